@@ -1,0 +1,394 @@
+Imports System.Threading
+Imports System.Security.AccessControl
+Imports System.Data.OleDb
+
+Imports Microsoft.Win32
+
+
+
+Partial Public Class Aufgaben4
+    Inherits System.Windows.Forms.RibbonForm
+
+    ''' <summary>
+    ''' Any value other than exactly "englisch" selects the German texts. The comparison is
+    ''' case-sensitive unless Option Compare Text is set, so "Englisch" also gives German.
+    ''' </summary>
+    Public langu As String
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+
+    ''' <summary>
+    ''' Opens the detail window for a new task, refreshes the task count for the current tab and
+    ''' pre-fills the time and status lists.
+    ''' </summary>
+    Private Sub neueadresse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles neueadresse.Click
+        ' From here on, a failing statement is skipped and the next one runs, so no error from
+        ' this handler reaches the user.
+        On Error Resume Next
+        Detail.Show()
+        tapindex = TabControl1.SelectedIndex
+        Select Case langu
+            Case "englisch"
+                Select Case tapindex
+                    Case 0
+                        ' The & operator binds looser than the minus, so the count is subtracted
+                        ' before it is joined to the text. A RowCount of 5 shows "Number of tasks:
+                        ' 4".
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView1.RowCount - 1
+                    Case 1
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView3.RowCount - 1
+                    Case 2
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView4.RowCount - 1
+                    Case 3
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView5.RowCount - 1
+                End Select
+            Case Else
+                Select Case tapindex
+                    Case 0
+                        ' The German text also names the selected tab, for example "Anzahl Privat
+                        ' : 4" when that tab is selected.
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView1.RowCount - 1
+                    Case 1
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView3.RowCount - 1
+                    Case 2
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView4.RowCount - 1
+                    Case 3
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView5.RowCount - 1
+                End Select
+        End Select
+        On Error Resume Next
+        Detail.Show()
+        ' Puts the current time at the top of the list so that selecting index 0 pre-fills it.
+        Detail.ComboBox1.Items.Insert(0, TimeValue(Now))
+        Detail.ComboBox1.SelectedIndex = 0
+        Detail.ComboBox2.SelectedIndex = 0
+        Select Case langu
+            Case "englisch"
+                Detail.ComboBox3.Items.Add("New")
+                Detail.ComboBox3.Items.Add("In progress")
+                Detail.ComboBox3.Items.Add("Finished")
+                Detail.ComboBox3.Items.Add("Cancelled")
+                Detail.ComboBox3.Items.Add("Info")
+                Detail.Text = "New task"
+            Case Else
+                Detail.ComboBox3.Items.Add("Erstellt")
+                Detail.ComboBox3.Items.Add("In Arbeit")
+                Detail.ComboBox3.Items.Add("Fertig")
+                Detail.ComboBox3.Items.Add("Abbruch")
+                Detail.ComboBox3.Items.Add("Info")
+        End Select
+        ' Defaults the status to its first entry, "New" or "Erstellt".
+        Detail.ComboBox3.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Loads the current row of the selected tab's grid into the detail window for editing.
+    ''' </summary>
+    Private Sub adresseändern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adresseändern.Click
+
+
+        Select Case langu
+            Case "englisch"
+                Detail.Text = "Change task"
+            Case Else
+                Detail.Text = "Aufgabe ändern"
+        End Select
+        ' Errors after this point are skipped. Without a current row, the reads below fail and the
+        ' fields keep their earlier contents.
+        On Error Resume Next
+        Detail.Show()
+        tapindex = TabControl1.SelectedIndex
+        ' The status entries are added before column 3 is copied into ComboBox3, so a matching
+        ' entry can already be in the list when its text is set.
+        Select Case langu
+            Case "englisch"
+                Detail.ComboBox3.Items.Add("New")
+                Detail.ComboBox3.Items.Add("In progress")
+                Detail.ComboBox3.Items.Add("Finished")
+                Detail.ComboBox3.Items.Add("Cancelled")
+                Detail.ComboBox3.Items.Add("Information")
+                Detail.Text = "Edit task"
+            Case Else
+                Detail.ComboBox3.Items.Add("Erstellt")
+                Detail.ComboBox3.Items.Add("In Arbeit")
+                Detail.ComboBox3.Items.Add("Fertig")
+                Detail.ComboBox3.Items.Add("Abgebrochen")
+                Detail.ComboBox3.Items.Add("Information")
+        End Select
+
+        Select Case tapindex
+            Case 0
+                Dim spalteId As Object
+                Dim spatitel As Object
+                Dim spalteplace As Object
+                Dim spalteort As Object
+                Dim spalteinfo As Object
+                Dim spalteimage As Object
+
+                ' Columns 0 to 4 are ID, title, time, status and info. Column 9 holds the image
+                ' file path.
+                spalteId = DataGridView1.CurrentRow.Cells(0).Value
+                spatitel = DataGridView1.CurrentRow.Cells(1).Value
+                spalteplace = DataGridView1.CurrentRow.Cells(2).Value
+                spalteort = DataGridView1.CurrentRow.Cells(3).Value
+                spalteinfo = DataGridView1.CurrentRow.Cells(4).Value
+                spalteimage = DataGridView1.CurrentRow.Cells(9).Value
+                ' A column's value is copied only while the column is visible. For a hidden
+                ' column, the detail field is left as it was.
+                If DataGridView1.Columns(0).Visible = True Then
+                    Detail.TextBox1.Text = spalteId
+                End If
+                If DataGridView1.Columns(1).Visible = True Then
+                    Detail.TextBox5.Text = spatitel
+                End If
+                If DataGridView1.Columns(2).Visible = True Then
+                    Detail.ComboBox1.Text = spalteplace
+                End If
+                If DataGridView1.Columns(3).Visible = True Then
+                    Detail.ComboBox3.Text = spalteort
+                End If
+                If DataGridView1.Columns(4).Visible = True Then
+                    Detail.TextBox4.Text = spalteinfo
+                End If
+
+                ' The image path is copied whether or not column 9 is visible.
+                Detail.TextBox9.Text = spalteimage
+                ' An empty cell gives an empty path, and a file that does not exist also makes
+                ' FromFile fail. The error is skipped, so the old picture stays and the tooltip
+                ' below is still set.
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+            Case 1
+                Dim spalteId As Object
+                Dim spatitel As Object
+                Dim spalteplace As Object
+                Dim spalteort As Object
+                Dim spalteinfo As Object
+                Dim spalteimage As Object
+
+                spalteId = DataGridView3.CurrentRow.Cells(0).Value
+                spatitel = DataGridView3.CurrentRow.Cells(1).Value
+                spalteplace = DataGridView3.CurrentRow.Cells(2).Value
+                spalteort = DataGridView3.CurrentRow.Cells(3).Value
+                spalteinfo = DataGridView3.CurrentRow.Cells(4).Value
+                spalteimage = DataGridView3.CurrentRow.Cells(9).Value
+                If DataGridView3.Columns(0).Visible = True Then
+                    Detail.TextBox1.Text = spalteId
+                End If
+                If DataGridView3.Columns(1).Visible = True Then
+                    Detail.TextBox5.Text = spatitel
+                End If
+                If DataGridView3.Columns(2).Visible = True Then
+                    Detail.ComboBox1.Text = spalteplace
+                End If
+                If DataGridView3.Columns(3).Visible = True Then
+                    Detail.ComboBox3.Text = spalteort
+                End If
+                If DataGridView3.Columns(4).Visible = True Then
+                    Detail.TextBox4.Text = spalteinfo
+                End If
+
+                Detail.TextBox9.Text = spalteimage
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+            Case 2
+                Dim spalteId As Object
+                Dim spatitel As Object
+                Dim spalteplace As Object
+                Dim spalteort As Object
+                Dim spalteinfo As Object
+                Dim spalteimage As Object
+
+                spalteId = DataGridView4.CurrentRow.Cells(0).Value
+                spatitel = DataGridView4.CurrentRow.Cells(1).Value
+                spalteplace = DataGridView4.CurrentRow.Cells(2).Value
+                spalteort = DataGridView4.CurrentRow.Cells(3).Value
+                spalteinfo = DataGridView4.CurrentRow.Cells(4).Value
+                spalteimage = DataGridView4.CurrentRow.Cells(9).Value
+                If DataGridView4.Columns(0).Visible = True Then
+                    Detail.TextBox1.Text = spalteId
+                End If
+                If DataGridView4.Columns(1).Visible = True Then
+                    Detail.TextBox5.Text = spatitel
+                End If
+                If DataGridView4.Columns(2).Visible = True Then
+                    Detail.ComboBox1.Text = spalteplace
+                End If
+                If DataGridView4.Columns(3).Visible = True Then
+                    Detail.ComboBox3.Text = spalteort
+                End If
+                If DataGridView4.Columns(4).Visible = True Then
+                    Detail.TextBox4.Text = spalteinfo
+                End If
+
+                Detail.TextBox9.Text = spalteimage
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+            Case 3
+                Dim spalteId As Object
+                Dim spatitel As Object
+                Dim spalteplace As Object
+                Dim spalteort As Object
+                Dim spalteinfo As Object
+                Dim spalteimage As Object
+
+                spalteId = DataGridView5.CurrentRow.Cells(0).Value
+                spatitel = DataGridView5.CurrentRow.Cells(1).Value
+                spalteplace = DataGridView5.CurrentRow.Cells(2).Value
+                spalteort = DataGridView5.CurrentRow.Cells(3).Value
+                spalteinfo = DataGridView5.CurrentRow.Cells(4).Value
+                spalteimage = DataGridView5.CurrentRow.Cells(9).Value
+                If DataGridView5.Columns(0).Visible = True Then
+                    Detail.TextBox1.Text = spalteId
+                End If
+                If DataGridView5.Columns(1).Visible = True Then
+                    Detail.TextBox5.Text = spatitel
+                End If
+                If DataGridView5.Columns(2).Visible = True Then
+                    Detail.ComboBox1.Text = spalteplace
+                End If
+                If DataGridView5.Columns(3).Visible = True Then
+                    Detail.ComboBox3.Text = spalteort
+                End If
+                If DataGridView5.Columns(4).Visible = True Then
+                    Detail.TextBox4.Text = spalteinfo
+                End If
+
+                Detail.TextBox9.Text = spalteimage
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+        End Select
+        ' The fonts always come from DataGridView1, whichever tab is being edited.
+        Detail.TextBox1.Font = DataGridView1.DefaultCellStyle.Font
+        Detail.TextBox4.Font = DataGridView1.DefaultCellStyle.Font
+        Detail.TextBox5.Font = DataGridView1.DefaultCellStyle.Font
+        Detail.ComboBox1.Font = DataGridView1.DefaultCellStyle.Font
+    End Sub
+
+    ''' <summary>
+    ''' Deletes a row from the selected tab's grid after a yes/no question, then plays a sound and
+    ''' refreshes the task count.
+    ''' </summary>
+    Private Sub adresselöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adresselöschen.Click
+        Dim umfrage As Object
+        Dim daten As Object
+        Dim c As Integer
+
+        On Error Resume Next
+        tapindex = TabControl1.SelectedIndex
+
+        Select Case tapindex
+            Case 0
+                daten = DataGridView1.CurrentRow.Cells(0).Value
+                ' c is still 0 here, so this takes the row of the first entry in SelectedCells.
+                ' The ID shown in the question comes from CurrentRow.
+                c = DataGridView1.SelectedCells(c).RowIndex
+
+                Select Case langu
+                    Case "englisch"
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                    Case Else
+                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                End Select
+                ' Only a Yes answer removes the row. No leaves the grid unchanged.
+                If umfrage = vbYes Then
+                    DataGridView1.Rows.RemoveAt(c)
+                End If
+            Case 1
+
+                daten = DataGridView3.CurrentRow.Cells(0).Value
+                c = DataGridView3.SelectedCells(c).RowIndex
+                Select Case langu
+                    Case "englisch"
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                    Case Else
+                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                End Select
+                If umfrage = vbYes Then
+                    DataGridView3.Rows.RemoveAt(c)
+                End If
+            Case 2
+
+                daten = DataGridView4.CurrentRow.Cells(0).Value
+                c = DataGridView4.SelectedCells(c).RowIndex
+                Select Case langu
+                    Case "englisch"
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                    Case Else
+                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                End Select
+                If umfrage = vbYes Then
+                    DataGridView4.Rows.RemoveAt(c)
+                End If
+            Case 3
+
+                daten = DataGridView5.CurrentRow.Cells(0).Value
+                c = DataGridView5.SelectedCells(c).RowIndex
+                Select Case langu
+                    Case "englisch"
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                    Case Else
+                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                End Select
+                If umfrage = vbYes Then
+                    DataGridView5.Rows.RemoveAt(c)
+                End If
+        End Select
+        ' The sound plays whenever RibbonButton43 is unchecked, whether or not the row was
+        ' deleted. Background mode returns at once and does not wait for the sound to end.
+        If RibbonButton43.Checked = False Then
+            My.Computer.Audio.Play(My.Resources.button_43, AudioPlayMode.Background)
+        End If
+
+        ' The tab index is read again so the count below reflects the grid after the removal.
+        tapindex = TabControl1.SelectedIndex
+        Select Case langu
+            Case "englisch"
+                Select Case tapindex
+                    Case 0
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView1.RowCount - 1
+                    Case 1
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView3.RowCount - 1
+                    Case 2
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView4.RowCount - 1
+                    Case 3
+                        ToolStripStatusLabel5.Text = "Number of tasks: " & DataGridView5.RowCount - 1
+                End Select
+            Case Else
+                Select Case tapindex
+                    Case 0
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView1.RowCount - 1
+                    Case 1
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView3.RowCount - 1
+                    Case 2
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView4.RowCount - 1
+                    Case 3
+                        ToolStripStatusLabel5.Text = "Anzahl " & TabControl1.SelectedTab.Text & " : " & DataGridView5.RowCount - 1
+                End Select
+        End Select
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        ' Reuses the ribbon delete handler, so toolbar and ribbon behave the same.
+        Call adresselöschen_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        Detail.Text = "Aufgabe ändern"
+        Call adresseändern_Click(sender, e)
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the time in the window label and in the status bar on every tick.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        'Setze den Text der Uhrzeit auf die Uhrzeit (TimeValue und Now sind VB-Funktionen!)
+        Dim dTime As Date
+        ' TimeValue leaves only the time of day. VB's string conversion drops the date part of
+        ' such a value, so a tick at 14:05:09 shows just the time in the current culture's format.
+        dTime = TimeValue(Now)
+        Label3.Text = dTime
+        ToolStripStatusLabel4.Text = dTime
+    End Sub
+End Class
