@@ -203,7 +203,7 @@ Partial Public Class Aufgaben4
 
             ' The file is read as Windows-1252 (code page 1252), whatever the variable name says.
             ' Umlauts in saved tasks depend on writing with the same code page.
-            Dim utf8WithoutBom As Text.Encoding = Text.Encoding.GetEncoding(1252)
+            Dim utf8WithoutBom As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
             Dim sr As IO.StreamReader = New IO.StreamReader(ladendatei, utf8WithoutBom)
 
             ' The first line of the file is read but not used. It still has to be consumed so that

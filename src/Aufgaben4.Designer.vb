@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Aufgaben4
     Inherits System.Windows.Forms.RibbonForm
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
 
     'HINWEIS: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -1908,4 +1924,103 @@ Partial Class Aufgaben4
 		Me.PerformLayout()
 
 	End Sub
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents neueadresse As System.Windows.Forms.Button
+    Friend WithEvents adresseändern As System.Windows.Forms.Button
+    Friend WithEvents adresselöschen As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NeueAdresseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÄnderncontextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschencontextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpalteLöschenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortierencontextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NachObenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NachUntenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpaltenUmbenennenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents PrintDocument2 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Ribbon1 As System.Windows.Forms.Ribbon
+    Friend WithEvents RibbonTab1 As System.Windows.Forms.RibbonTab
+    Friend WithEvents RibbonPanel1 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel2 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel3 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonTab2 As System.Windows.Forms.RibbonTab
+    Friend WithEvents RibbonPanel4 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel5 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel6 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonTab3 As System.Windows.Forms.RibbonTab
+    Friend WithEvents RibbonPanel7 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel9 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonTab4 As System.Windows.Forms.RibbonTab
+    Friend WithEvents RibbonPanel10 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel11 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents RibbonPanel12 As System.Windows.Forms.RibbonPanel
+    Friend WithEvents NeuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÖffnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpeichernUnterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeitenansichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowsKontakteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutlookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BeendenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NeueAdresseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÄndernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpalteLöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NachObenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NachUntenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SchriftartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SchriftfarbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HintergrunfarbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ÜberschriftenumbenennenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ErinnerungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TonAusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeutschToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglischToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StandardeinstellungToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdatePrüfenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DonationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NeuToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ÖffnenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SpeichernToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DruckenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RibbonButton2 As System.Windows.Forms.RibbonButton
+    Friend WithEvents RibbonButton3 As System.Windows.Forms.RibbonButton
+    Friend WithEvents RibbonButton4 As System.Windows.Forms.RibbonButton
+    Friend WithEvents RibbonButton5 As System.Windows.Forms.RibbonButton
+    Friend BT_venden As New System.Windows.Forms.Button
 End Class
