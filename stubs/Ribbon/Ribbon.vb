@@ -255,9 +255,10 @@ Namespace System.Windows.Forms
         End Property
 
         Friend Overrides Function Erzeugen() As ToolStripItem
-            Dim box As New ToolStripComboBox With {.Width = TextBoxWidth}
+            Dim box As New ToolStripComboBox
             AddHandler box.SelectedIndexChanged,
                 Sub()
+
                     If Not _waehlt AndAlso box.SelectedIndex >= 0 Then SelectedItem = DropDownItems(box.SelectedIndex)
                 End Sub
             View = box
@@ -406,8 +407,8 @@ Namespace System.Windows.Forms
     Public Class Ribbon
         Inherits Control
         Private _orbText As String
-        Private ReadOnly _kopf As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top}
-        Private ReadOnly _flaeche As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False, .AutoScroll = True}
+        Private ReadOnly _kopf As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .ShowItemToolTips = False}
+        Private ReadOnly _flaeche As New FlowLayoutPanel With {.Dock = DockStyle.Fill}
         Private _orb As ToolStripDropDownButton
         Public ReadOnly Property Tabs As New List(Of RibbonTab)
         Public ReadOnly Property OrbDropDown As New RibbonOrbDropDown
@@ -421,7 +422,7 @@ Namespace System.Windows.Forms
 
         Public Sub New()
             Dock = DockStyle.Top
-            Height = 90
+            Height = 100
             Controls.Add(_flaeche)
             Controls.Add(_kopf)
         End Sub
@@ -446,8 +447,6 @@ Namespace System.Windows.Forms
             _kopf.Items.Add(_orb)
             For Each eintrag As RibbonItem In QuickAcessToolbar.Items
                 Dim ansicht = eintrag.Darstellen(True)
-                ansicht.DisplayStyle = ToolStripItemDisplayStyle.Image
-                ansicht.ToolTipText = eintrag.Text
                 ansicht.Visible = QuickAcessToolbar.Visible
                 QuickAcessToolbar.Ansichten.Add(ansicht)
                 _kopf.Items.Add(ansicht)
