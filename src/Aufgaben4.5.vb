@@ -60,9 +60,9 @@ Partial Public Class Aufgaben4
             Dim i, z, o, p As Integer
             Dim test, test1, test2, test3
 
-            ' Written in the system ANSI code page, while the loader reads with code page 1252.
-            ' Umlauts only survive a round trip where those two are the same.
-            _StreamWriter = New StreamWriter(Filename, False, System.Text.Encoding.Default)
+            ' Written in code page 1252, the code page the loaders read with, so umlauts survive
+            ' a round trip.
+            _StreamWriter = New StreamWriter(Filename, False, System.Text.Encoding.GetEncoding(1252))
 
             ' Each tab is selected in turn to read its title. prioa is selected last so that
             ' priority A is shown after saving.
@@ -568,8 +568,9 @@ Partial Public Class Aufgaben4
                     Werte_Aa = Split(zeile_Aa, ";")
                     ' Every saved line ends with ";", so Split returns one item more than the
                     ' cells written. For example, "a;b;c;d;e;" gives six items, and the last one
-                    ' is "".
-                    DataGridView1.Rows.Add(Split(zeile_Aa, ";"))
+                    ' is "". ReDim Preserve fits them to the grid's columns.
+                    ReDim Preserve Werte_Aa(DataGridView1.Columns.Count - 1)
+                    DataGridView1.Rows.Add(Werte_Aa)
                 Next wert_Aa
 
                 Dim zeile_Ab As String
@@ -579,7 +580,8 @@ Partial Public Class Aufgaben4
                 For wert_Ab = 1 To Zeile_2
                     zeile_Ab = objStreamReader.ReadLine
                     Werte_Ab = Split(zeile_Ab, ";")
-                    DataGridView3.Rows.Add(Split(zeile_Ab, ";"))
+                    ReDim Preserve Werte_Ab(DataGridView3.Columns.Count - 1)
+                    DataGridView3.Rows.Add(Werte_Ab)
 
                 Next wert_Ab
 
@@ -589,7 +591,8 @@ Partial Public Class Aufgaben4
                 For wert_Ac = 1 To Zeile_3
                     zeile_Ac = objStreamReader.ReadLine
                     Werte_Ac = Split(zeile_Ac, ";")
-                    DataGridView4.Rows.Add(Split(zeile_Ac, ";"))
+                    ReDim Preserve Werte_Ac(DataGridView4.Columns.Count - 1)
+                    DataGridView4.Rows.Add(Werte_Ac)
 
                 Next wert_Ac
 
@@ -599,7 +602,8 @@ Partial Public Class Aufgaben4
                 For wert_Ad = 1 To Zeile_4
                     zeile_Ad = objStreamReader.ReadLine
                     Werte_Ad = Split(zeile_Ad, ";")
-                    DataGridView5.Rows.Add(Split(zeile_Ad, ";"))
+                    ReDim Preserve Werte_Ad(DataGridView5.Columns.Count - 1)
+                    DataGridView5.Rows.Add(Werte_Ad)
 
                 Next wert_Ad
 

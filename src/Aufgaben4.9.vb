@@ -206,10 +206,6 @@ Partial Public Class Aufgaben4
             Dim utf8WithoutBom As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
             Dim sr As IO.StreamReader = New IO.StreamReader(ladendatei, utf8WithoutBom)
 
-            ' The first line of the file is read but not used. It still has to be consumed so that
-            ' the tab titles start on the second line.
-            Dim readText As String = sr.ReadLine()
-
             Dim smellezo3 As String
             smellezo3 = ladendatei
 
@@ -222,7 +218,7 @@ Partial Public Class Aufgaben4
 
             Dim zeile1, zeile2, zeile3, zeile4 As String
 
-            ' File layout: one skipped line, four tab titles (prio a, prio b, prio c, Erledigt),
+            ' File layout, as GridboxSave writes it: four tab titles (prio a, prio b, prio c, Erledigt),
             ' four row counts in the same order, then the rows of each grid in that order.
             prioatext = sr.ReadLine()
             priobtext = sr.ReadLine()
@@ -252,20 +248,22 @@ Partial Public Class Aufgaben4
 
             Dim array(), neuezeile, neuezeile2, neuezeile3, neuezeile4 As String
             Dim i, x As Integer
-            ' Each row line is split on ";" and each piece fills one cell. For example, "A;B;;D"
-            ' gives four cells, the third one empty.
+            ' Each row line is split on ";" and each piece fills one cell, fitted to the grid's
+            ' columns. For example, "A;B;;D" gives five cells, the third and the fifth empty.
             For i = 1 To zeile1
                 neuezeile = sr.ReadLine
 
                 array = Split(neuezeile, ";")
-                Me.DataGridView1.Rows.Add(Split(neuezeile, ";"))
+                ReDim Preserve array(DataGridView1.Columns.Count - 1)
+                Me.DataGridView1.Rows.Add(array)
             Next i
 
             For x = 1 To zeile2
                 neuezeile2 = sr.ReadLine
 
                 array = Split(neuezeile2, ";")
-                Me.DataGridView3.Rows.Add(Split(neuezeile2, ";"))
+                ReDim Preserve array(DataGridView3.Columns.Count - 1)
+                Me.DataGridView3.Rows.Add(array)
             Next x
 
             Dim I2 As Integer
@@ -275,14 +273,16 @@ Partial Public Class Aufgaben4
                 neuezeile3 = sr.ReadLine
 
                 array = Split(neuezeile3, ";")
-                Me.DataGridView4.Rows.Add(Split(neuezeile3, ";"))
+                ReDim Preserve array(DataGridView4.Columns.Count - 1)
+                Me.DataGridView4.Rows.Add(array)
             Next I2
 
             For I3 = 1 To zeile4
                 neuezeile4 = sr.ReadLine
 
                 array = Split(neuezeile4, ";")
-                Me.DataGridView5.Rows.Add(Split(neuezeile4, ";"))
+                ReDim Preserve array(DataGridView5.Columns.Count - 1)
+                Me.DataGridView5.Rows.Add(array)
             Next I3
 
         End If

@@ -34,4 +34,44 @@ Module Ui
         Application.DoEvents()
         Return fenster
     End Function
+
+    Private ReadOnly Antworten As New Queue(Of Object)
+
+    ''' <summary>
+    ''' Answers the next boxes the program shows, in order: a DialogResult answers a message box,
+    ''' a text fills a file dialog's name and confirms it.
+    ''' </summary>
+    Sub Antworte(ByVal ParamArray antwort() As Object)
+        For Each a In antwort
+            Antworten.Enqueue(a)
+        Next
+        Dim uhr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler uhr.Tick, Sub()
+                                 If Antworten.Count = 0 Then uhr.Stop() : Return
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                     If TypeOf Antworten.Peek() Is DialogResult AndAlso f.GetType().Name = "MessageBoxForm" Then
+                                         f.DialogResult = CType(Antworten.Dequeue(), DialogResult)
+                                     ElseIf TypeOf Antworten.Peek() Is String AndAlso f.GetType().Name = "DialogForm" Then
+                                         Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(Antworten.Dequeue())
+                                         f.AcceptButton.PerformClick()
+                                     End If
+                                 Next
+                             End Sub
+        uhr.Start()
+    End Sub
+
+    ''' <summary>Every control inside a form.</summary>
+    Function Alle(ByVal f As Control) As IEnumerable(Of Control)
+        Return f.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Alle(c)))
+    End Function
+
+    ''' <summary>The cell texts of a grid's rows, each row joined with "|".</summary>
+    Function Zeilen(ByVal liste As DataGridView) As String()
+        Return liste.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))).ToArray()
+    End Function
+
+    ''' <summary>Points the registry's last list at the given file, as a save does.</summary>
+    Sub LetzteListe(ByVal datei As String)
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Dateiname", datei)
+    End Sub
 End Module
