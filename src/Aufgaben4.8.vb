@@ -662,6 +662,17 @@ Partial Public Class Aufgaben4
         e.Effect = DragDropEffects.Move
     End Sub
 
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown, DataGridView3.MouseDown, DataGridView4.MouseDown, DataGridView5.MouseDown
+        ' Arms the drag for the MouseMove handlers: the row under the mouse and the system drag
+        ' size around the point. Off a row, no drag is armed.
+        fromIndex = CType(sender, DataGridView).HitTest(e.X, e.Y).RowIndex
+        If fromIndex <> -1 Then
+            dragRect = New Rectangle(New Point(e.X - SystemInformation.DragSize.Width \ 2, e.Y - SystemInformation.DragSize.Height \ 2), SystemInformation.DragSize)
+        Else
+            dragRect = Rectangle.Empty
+        End If
+    End Sub
+
     Private Sub DataGridView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseMove
         ' Dragging starts only while the left button is held and the pointer has left dragRect.
         ' Rectangle.Empty means no drag is armed, and the row at fromIndex is what gets dragged.
