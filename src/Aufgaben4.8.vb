@@ -253,8 +253,11 @@ Partial Public Class Aufgaben4
             unternehmen = Kontakte.Kontakt_LesenUndAndern("HpPrivat", "", suche, "Lesen").ToString()
 
             ' The argument order decides which column receives each field and has to match the
-            ' column layout of DataGridView1.
-            DataGridView1.Rows.Add(name, str, ort, TelefonPrivat, mobile, Geburtstag, email, unternehmen, TelefonArbeit)
+            ' column layout of DataGridView1. ReDim Preserve fits the fields to the grid's columns,
+            ' so with five columns the last four are dropped.
+            Dim felder() As Object = {name, str, ort, TelefonPrivat, mobile, Geburtstag, email, unternehmen, TelefonArbeit}
+            ReDim Preserve felder(DataGridView1.Columns.Count - 1)
+            DataGridView1.Rows.Add(felder)
 
             ProgressBar1.PerformStep()
 
@@ -319,16 +322,16 @@ Partial Public Class Aufgaben4
         Loop
         sReader.Close()
 
+        ' The tenth table column is dropped before binding, so the grid gets nine columns (Mono
+        ' keeps a broken tenth grid column when it is dropped after binding). Whatever stood in
+        ' the tenth field is lost. The widths below address columns by index and are unaffected.
+        dTable.Columns.RemoveAt(9)
         DataGridView1.DataSource = dTable
         DataGridView1.Columns(0).Width = 175
         DataGridView1.Columns(1).Width = 170
         DataGridView1.Columns(2).Width = 170
         DataGridView1.Columns(3).Width = 150
         DataGridView1.Columns(4).Width = 170
-        ' Dropping the tenth table column after binding also removes it from the grid. Nine
-        ' columns remain, and whatever stood in the tenth field is lost. The widths above address
-        ' columns by index and are unaffected.
-        dTable.Columns.RemoveAt(9)
 
     End Sub
 
