@@ -303,6 +303,14 @@ Partial Public Class Aufgaben4
 
         MorePages = False
 
+        ' On paper Mono places strings in points whatever the page unit, so a printed page is
+        ' drawn in points scaled to hundredths of an inch, where lines and strings meet on both
+        ' platforms. alles draws the four grids and sets e.HasMorePages.
+        If Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
+        alles(sender, e)
     End Sub
     ''' <summary>
     ''' Draws DataGridView1, 3, 4 and 5 one after another as bordered tables, with a 25-pixel left

@@ -38,8 +38,8 @@ Module Ui
     Private ReadOnly Antworten As New Queue(Of Object)
 
     ''' <summary>
-    ''' Answers the next boxes the program shows, in order: a DialogResult answers a message box,
-    ''' a text fills a file dialog's name and confirms it.
+    ''' Answers the next boxes the program shows, in order: a DialogResult answers a message box
+    ''' (OK confirms a print dialog), a text fills a file dialog's name or an input box and confirms it.
     ''' </summary>
     Sub Antworte(ByVal ParamArray antwort() As Object)
         For Each a In antwort
@@ -49,10 +49,18 @@ Module Ui
         AddHandler uhr.Tick, Sub()
                                  If Antworten.Count = 0 Then uhr.Stop() : Return
                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                     If TypeOf Antworten.Peek() Is DialogResult AndAlso f.GetType().Name = "MessageBoxForm" Then
+                                     Dim naechste = Antworten.Peek()
+                                     Dim art = f.GetType().Name
+                                     If art = "MessageBoxForm" AndAlso TypeOf naechste Is DialogResult Then
                                          f.DialogResult = CType(Antworten.Dequeue(), DialogResult)
-                                     ElseIf TypeOf Antworten.Peek() Is String AndAlso f.GetType().Name = "DialogForm" Then
+                                     ElseIf art = "DialogForm" AndAlso TypeOf naechste Is DialogResult Then
+                                         Antworten.Dequeue()
+                                         f.AcceptButton.PerformClick()
+                                     ElseIf art = "DialogForm" Then
                                          Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(Antworten.Dequeue())
+                                         f.AcceptButton.PerformClick()
+                                     ElseIf f.GetType() Is GetType(Form) AndAlso TypeOf naechste Is String Then
+                                         Alle(f).OfType(Of TextBox).First().Text = CStr(Antworten.Dequeue())
                                          f.AcceptButton.PerformClick()
                                      End If
                                  Next

@@ -1,0 +1,56 @@
+Imports System.IO
+Imports Xunit
+
+Public Class DruckTests
+
+    ''' <summary>The folder the PDF printer writes to: PDF in the user's home from /etc/passwd.</summary>
+    Private Shared ReadOnly ablage As String = Path.Combine(File.ReadAllLines("/etc/passwd").Select(Function(z) z.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5), "PDF")
+
+    ''' <summary>Prints through Datei > Drucken on the PDF printer in landscape and returns each page's text.</summary>
+    Private Shared Function Drucken(ByVal fenster As Global.Aufgaben4.Aufgaben4) As String()
+        Dim vorher = If(Directory.Exists(ablage), Directory.GetFiles(ablage, "*.pdf"), {})
+        Antworte(DialogResult.OK, "1")
+        fenster.DruckenToolStripMenuItem.PerformClick()
+        Dim pdf As String = Nothing
+        For warten = 1 To 120
+            pdf = If(Directory.Exists(ablage), Directory.GetFiles(ablage, "*.pdf").Except(vorher).FirstOrDefault(), Nothing)
+            If pdf IsNot Nothing AndAlso New FileInfo(pdf).Length > 0 Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Threading.Thread.Sleep(1000)
+        Dim text = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+        Return text.Split(ChrW(12)).Where(Function(seite) seite.Trim() <> "").ToArray()
+    End Function
+
+    <Fact>
+    Public Sub DruckenZeigtAlleVierListen()
+        Ui.Run(Sub()
+                   LetzteListe("")
+                   Dim fenster = Hauptfenster()
+                   fenster.DataGridView1.Rows.Add("Einkaufen", "15.12.2026", "10:00", "Erstellt", "Milch")
+                   fenster.DataGridView1.Rows.Add("Zahnarzt", "16.12.2026", "9:30", "In Arbeit", "")
+                   fenster.DataGridView4.Rows.Add("Keller", "21.12.2026", "14:00", "Information", "")
+                   fenster.DataGridView5.Rows.Add("Post", "14.12.2026", "8:00", "Fertig", "")
+                   Dim seiten = Drucken(fenster)
+                   Assert.Single(seiten)
+                   For Each wort In {"Aufgabe", "Datum", "Uhrzeit", "Status", "Detail", "Einkaufen", "Milch", "Zahnarzt", "In Arbeit", "Keller", "Post", "Fertig"}
+                       Assert.Contains(wort, seiten(0))
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EineLangeListeGehtAufDerZweitenSeiteWeiter()
+        Ui.Run(Sub()
+                   LetzteListe("")
+                   Dim fenster = Hauptfenster()
+                   For i = 1 To 45
+                       fenster.DataGridView1.Rows.Add("Aufgabe " & i, "15.12.2026", "10:00", "Erstellt", "")
+                   Next
+                   Dim seiten = Drucken(fenster)
+                   Assert.Equal(2, seiten.Length)
+                   Assert.Contains("Aufgabe 1 ", seiten(0))
+                   Assert.Contains("Aufgabe 45", seiten(1))
+               End Sub)
+    End Sub
+End Class
