@@ -88,7 +88,7 @@ Partial Public Class Aufgaben4
         DataGridView5.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
 
         ' Only DataGridView5 gets the grey text colour.
-        DataGridView5.ForeColor = Color.DarkGray
+        DataGridView5.DefaultCellStyle.ForeColor = Color.DarkGray
 
         On Error Resume Next
         ' A missing key or value comes back as Nothing, which is not equal to "englisch", so the

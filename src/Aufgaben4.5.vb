@@ -197,7 +197,7 @@ Partial Public Class Aufgaben4
             My.Settings.schrift = ToolStripComboBox1.SelectedItem
             Dim colour As Color
 
-            colour = DataGridView1.ForeColor
+            colour = DataGridView1.DefaultCellStyle.ForeColor
 
             Dim num As Integer
             ' Colours are kept as one ARGB integer and restored with Color.FromArgb. For example,
@@ -438,10 +438,10 @@ Partial Public Class Aufgaben4
         ToolStripComboBox1.Text = "Arial"
         ToolStripComboBox2.Text = "12"
 
-        DataGridView1.ForeColor = Color.Black
-        DataGridView3.ForeColor = Color.Black
-        DataGridView4.ForeColor = Color.Black
-        DataGridView5.ForeColor = Color.Black
+        DataGridView1.DefaultCellStyle.ForeColor = Color.Black
+        DataGridView3.DefaultCellStyle.ForeColor = Color.Black
+        DataGridView4.DefaultCellStyle.ForeColor = Color.Black
+        DataGridView5.DefaultCellStyle.ForeColor = Color.Black
 
         DataGridView1.RowsDefaultCellStyle.BackColor() = Color.White
         DataGridView3.RowsDefaultCellStyle.BackColor() = Color.White

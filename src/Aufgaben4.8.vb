@@ -523,7 +523,7 @@ Partial Public Class Aufgaben4
         Dim old_ForeColor As System.Drawing.Color = System.Drawing.Color.FromArgb(My.Settings.farbe)
         ' Both colours are stored as packed ARGB integers; for example, -16777216 (&HFF000000) is
         ' opaque black.
-        Me.DataGridView1.ForeColor = old_ForeColor
+        Me.DataGridView1.DefaultCellStyle.ForeColor = old_ForeColor
 
         Dim old_BackColor As System.Drawing.Color = System.Drawing.Color.FromArgb(My.Settings.hintergrunda)
         Me.DataGridView1.RowsDefaultCellStyle.BackColor = old_BackColor

@@ -321,7 +321,7 @@ Partial Public Class Aufgaben4
             DataGridView3.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
             DataGridView4.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
             DataGridView5.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
-            DataGridView5.ForeColor = Color.DarkGray
+            DataGridView5.DefaultCellStyle.ForeColor = Color.DarkGray
 
             Dim temp As RibbonLabel = New RibbonLabel
             temp.Text = schriftdatei

@@ -164,10 +164,10 @@ Partial Public Class Aufgaben4
         ToolStripComboBox1.Text = "Arial"
         ToolStripComboBox2.Text = "12"
 
-        DataGridView1.ForeColor = Drawing.Color.Black
-        DataGridView3.ForeColor = Drawing.Color.Black
-        DataGridView4.ForeColor = Drawing.Color.Black
-        DataGridView5.ForeColor = Drawing.Color.DarkGray
+        DataGridView1.DefaultCellStyle.ForeColor = Drawing.Color.Black
+        DataGridView3.DefaultCellStyle.ForeColor = Drawing.Color.Black
+        DataGridView4.DefaultCellStyle.ForeColor = Drawing.Color.Black
+        DataGridView5.DefaultCellStyle.ForeColor = Drawing.Color.DarkGray
         DataGridView1.EnableHeadersVisualStyles = True
         DataGridView3.EnableHeadersVisualStyles = True
         DataGridView4.EnableHeadersVisualStyles = True
@@ -216,10 +216,10 @@ Partial Public Class Aufgaben4
         ' it, including DataGridView5, whose default is dark grey.
         ColorDialog1.ShowDialog()
 
-        DataGridView1.ForeColor = ColorDialog1.Color
-        DataGridView3.ForeColor = ColorDialog1.Color
-        DataGridView4.ForeColor = ColorDialog1.Color
-        DataGridView5.ForeColor = ColorDialog1.Color
+        DataGridView1.DefaultCellStyle.ForeColor = ColorDialog1.Color
+        DataGridView3.DefaultCellStyle.ForeColor = ColorDialog1.Color
+        DataGridView4.DefaultCellStyle.ForeColor = ColorDialog1.Color
+        DataGridView5.DefaultCellStyle.ForeColor = ColorDialog1.Color
     End Sub
 
     Private Sub ToolStripButton5_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton5.Click
