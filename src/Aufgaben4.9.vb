@@ -284,6 +284,8 @@ Partial Public Class Aufgaben4
                 ReDim Preserve array(DataGridView5.Columns.Count - 1)
                 Me.DataGridView5.Rows.Add(array)
             Next I3
+            ' Closed here so that the list can be saved to the same file again.
+            sr.Close()
 
         End If
 

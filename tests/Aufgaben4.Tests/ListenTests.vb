@@ -112,8 +112,9 @@ Public Class ListenTests
 
     <Fact>
     Public Sub BeendenMitJaSpeichertUndEndetDasProgramm()
-        Dim kind As New Process With {.StartInfo = New ProcessStartInfo("mono", """" & New Uri(GetType(Kind).Assembly.CodeBase).LocalPath & """ """ & datei & """ Yes") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        Dim kind As New Process With {.StartInfo = New ProcessStartInfo("mono", """" & New Uri(GetType(Kind).Assembly.CodeBase).LocalPath & """ """ & datei & """ Yes") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}}
         kind.Start()
+        kind.BeginErrorReadLine()
         Dim ausgabe = kind.StandardOutput.ReadToEnd()
         Assert.True(kind.WaitForExit(60000))
         Assert.DoesNotContain("noch offen", ausgabe)

@@ -9,6 +9,8 @@ Imports Xunit
 ''' </summary>
 Module Ui
     Sub Run(ByVal schritte As Action)
+        Antworten.Clear()
+        Meldungen.Clear()
         Dim fehler As Exception = Nothing
         Dim faden As New Thread(Sub()
                                     Try
@@ -37,6 +39,9 @@ Module Ui
 
     Private ReadOnly Antworten As New Queue(Of Object)
 
+    ''' <summary>The texts of the message boxes answered so far in this test.</summary>
+    Friend ReadOnly Meldungen As New List(Of String)
+
     ''' <summary>
     ''' Answers the next boxes the program shows, in order: a DialogResult answers a message box
     ''' (OK confirms a print dialog), a text fills a file dialog's name or an input box and confirms it.
@@ -52,6 +57,7 @@ Module Ui
                                      Dim naechste = Antworten.Peek()
                                      Dim art = f.GetType().Name
                                      If art = "MessageBoxForm" AndAlso TypeOf naechste Is DialogResult Then
+                                         Meldungen.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
                                          f.DialogResult = CType(Antworten.Dequeue(), DialogResult)
                                      ElseIf art = "DialogForm" AndAlso TypeOf naechste Is DialogResult Then
                                          Antworten.Dequeue()
