@@ -305,9 +305,11 @@ Partial Public Class Aufgaben4
 
         ' On paper Mono places strings in points whatever the page unit, so a printed page is
         ' drawn in points scaled to hundredths of an inch, where lines and strings meet on both
-        ' platforms. alles draws the four grids and sets e.HasMorePages.
+        ' platforms; reset first, as Mono hands every page the same Graphics. alles draws the four
+        ' grids and sets e.HasMorePages.
         If Not PrintDocument1.PrintController.IsPreview Then
             e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ResetTransform()
             e.Graphics.ScaleTransform(0.72F, 0.72F)
         End If
         alles(sender, e)

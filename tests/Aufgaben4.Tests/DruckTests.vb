@@ -6,12 +6,11 @@ Public Class DruckTests
     ''' <summary>The folder the PDF printer writes to: PDF in the user's home from /etc/passwd.</summary>
     Private Shared ReadOnly ablage As String = Path.Combine(File.ReadAllLines("/etc/passwd").Select(Function(z) z.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5), "PDF")
 
-    ''' <summary>Prints through Datei > Drucken on the PDF printer in landscape and returns each page's text.</summary>
-    Private Shared Function Drucken(ByVal fenster As Global.Aufgaben4.Aufgaben4) As String()
+    ''' <summary>Prints through Datei > Drucken on the PDF printer in landscape and returns each page's text; pdf is the file printed.</summary>
+    Private Shared Function Drucken(ByVal fenster As Global.Aufgaben4.Aufgaben4, Optional ByRef pdf As String = Nothing) As String()
         Dim vorher = If(Directory.Exists(ablage), Directory.GetFiles(ablage, "*.pdf"), {})
         Antworte(DialogResult.OK, "1")
         fenster.DruckenToolStripMenuItem.PerformClick()
-        Dim pdf As String = Nothing
         For warten = 1 To 120
             pdf = If(Directory.Exists(ablage), Directory.GetFiles(ablage, "*.pdf").Except(vorher).FirstOrDefault(), Nothing)
             If pdf IsNot Nothing AndAlso New FileInfo(pdf).Length > 0 Then Exit For
@@ -47,10 +46,15 @@ Public Class DruckTests
                    For i = 1 To 45
                        fenster.DataGridView1.Rows.Add("Aufgabe " & i, "15.12.2026", "10:00", "Erstellt", "")
                    Next
-                   Dim seiten = Drucken(fenster)
+                   Dim pdf As String = Nothing
+                   Dim seiten = Drucken(fenster, pdf)
                    Assert.Equal(2, seiten.Length)
                    Assert.Contains("Aufgabe 1 ", seiten(0))
                    Assert.Contains("Aufgabe 45", seiten(1))
+                   ' both pages draw their tasks at the same size: the height of each page's last task word
+                   Dim boxen = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+                   Dim höhen = Text.RegularExpressions.Regex.Split(boxen, "<page ").Skip(1).Select(Function(seite) Text.RegularExpressions.Regex.Matches(seite, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">Aufgabe<").Cast(Of Text.RegularExpressions.Match)().Last()).Select(Function(m) Double.Parse(m.Groups(2).Value, Globalization.CultureInfo.InvariantCulture) - Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
+                   Assert.Equal(höhen(0), höhen(1), 1)
                End Sub)
     End Sub
 End Class
