@@ -94,7 +94,7 @@ Partial Public Class Aufgaben4
             _StreamWriter.Write(DataGridView5.Rows.Count & vbCrLf)
 
 
-            With DataGridView1.Rows(1).Cells(0)
+            With DataGridView1.Rows(0).Cells(0)
                 _StreamWriter.Write(Column1.HeaderText + ";")
                 _StreamWriter.Write(Column2.HeaderText + ";")
                 _StreamWriter.Write(Column3.HeaderText + ";")

@@ -47,6 +47,16 @@ Public Class ListenTests
                    Assert.Equal("Was", fenster.Column1.HeaderText)
                    Assert.Equal("Privat", fenster.prioa.Text)
                    Assert.Equal(datei, fenster.ToolStripStatusLabel1.Text)
+
+                   ' with Prio A empty the other lists are saved and read back all the same
+                   fenster.DataGridView1.Rows.Clear()
+                   fenster.SpeichernToolStripMenuItem.PerformClick()
+                   fenster.NeuToolStripMenuItem.PerformClick()
+                   Antworte(datei)
+                   fenster.ÖffnenToolStripMenuItem.PerformClick()
+                   Assert.Empty(Zeilen(fenster.DataGridView1))
+                   Assert.Equal({"Steuer|20.12.2026|12:00|Erstellt|"}, Zeilen(fenster.DataGridView3))
+                   Assert.Equal("Was", fenster.Column1.HeaderText)
                End Sub)
     End Sub
 
