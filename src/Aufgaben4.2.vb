@@ -102,7 +102,7 @@ On Error Resume Next
 ' As with the info window, an error while showing Detail is dropped silently and the handler just
 ' returns.
 On Error Resume Next
-        Detail.Show()
+        neueadresse_Click(sender, e)
 
 
     End Sub

@@ -68,14 +68,14 @@ Partial Public Class Aufgaben4
                 Detail.ComboBox3.Items.Add("In progress")
                 Detail.ComboBox3.Items.Add("Finished")
                 Detail.ComboBox3.Items.Add("Cancelled")
-                Detail.ComboBox3.Items.Add("Info")
+                Detail.ComboBox3.Items.Add("Information")
                 Detail.Text = "New task"
             Case Else
                 Detail.ComboBox3.Items.Add("Erstellt")
                 Detail.ComboBox3.Items.Add("In Arbeit")
                 Detail.ComboBox3.Items.Add("Fertig")
-                Detail.ComboBox3.Items.Add("Abbruch")
-                Detail.ComboBox3.Items.Add("Info")
+                Detail.ComboBox3.Items.Add("Abgebrochen")
+                Detail.ComboBox3.Items.Add("Information")
         End Select
         ' Defaults the status to its first entry, "New" or "Erstellt".
         Detail.ComboBox3.SelectedIndex = 0

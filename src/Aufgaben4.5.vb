@@ -467,7 +467,7 @@ Partial Public Class Aufgaben4
         On Error Resume Next
         ' The selected tab index is stored in tapindex before Detail is shown.
         tapindex = TabControl1.SelectedIndex
-        Detail.Show()
+        neueadresse_Click(sender, e)
 
     End Sub
 

@@ -238,7 +238,7 @@ Partial Public Class Aufgaben4
 
     Private Sub NeueAdresseToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeueAdresseToolStripMenuItem1.Click
         On Error Resume Next
-        Detail.Show()
+        neueadresse_Click(sender, e)
     End Sub
 
     ''' <summary>

@@ -547,11 +547,11 @@ Partial Public Class Aufgaben4
         If e.Effect = DragDropEffects.Move Then
             Dim rowToMove As DataGridViewRow = CType(e.Data. _
                 GetData(GetType(DataGridViewRow)), DataGridViewRow)
-            ' The fallback is taken before RemoveAt, so after the removal it points one past the
-            ' last remaining row and appends the moved row. Five rows give 4; four rows remain,
-            ' and the row is inserted at 4.
+            ' The fallback is taken before RemoveAt, so it counts the moved row and the new-row
+            ' line out: four tasks and the new-row line give 3, and after the removal the row is
+            ' inserted at 3, as the last task.
             If dragIndex < 0 Then
-                dragIndex = DataGridView1.RowCount - 1
+                dragIndex = DataGridView1.RowCount - 2
             End If
             ' The row is removed before it is inserted because a DataGridViewRow can belong to
             ' only one grid at a time. Rows behind fromIndex shift down first: A,B,C,D,E with
@@ -579,7 +579,7 @@ Partial Public Class Aufgaben4
             Dim rowToMove As DataGridViewRow = CType(e.Data. _
                 GetData(GetType(DataGridViewRow)), DataGridViewRow)
             If dragIndex < 0 Then
-                dragIndex = DataGridView3.RowCount - 1
+                dragIndex = DataGridView3.RowCount - 2
             End If
             DataGridView3.Rows.RemoveAt(fromIndex)
             DataGridView3.Rows.Insert(dragIndex, rowToMove)
@@ -605,7 +605,7 @@ Partial Public Class Aufgaben4
             Dim rowToMove As DataGridViewRow = CType(e.Data. _
                 GetData(GetType(DataGridViewRow)), DataGridViewRow)
             If dragIndex < 0 Then
-                dragIndex = DataGridView4.RowCount - 1
+                dragIndex = DataGridView4.RowCount - 2
             End If
             DataGridView4.Rows.RemoveAt(fromIndex)
             DataGridView4.Rows.Insert(dragIndex, rowToMove)
@@ -631,7 +631,7 @@ Partial Public Class Aufgaben4
             Dim rowToMove As DataGridViewRow = CType(e.Data. _
                 GetData(GetType(DataGridViewRow)), DataGridViewRow)
             If dragIndex < 0 Then
-                dragIndex = DataGridView5.RowCount - 1
+                dragIndex = DataGridView5.RowCount - 2
             End If
             DataGridView5.Rows.RemoveAt(fromIndex)
             DataGridView5.Rows.Insert(dragIndex, rowToMove)

@@ -40,7 +40,8 @@ Public Class Detail
                     Aufgaben4.DataGridView1.CurrentCell = Aufgaben4.DataGridView1.Item(0, zeile)
 
                 Else
-                    Aufgaben4.DataGridView1.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Dim zeile = Aufgaben4.DataGridView1.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Aufgaben4.DataGridView1.CurrentCell = Aufgaben4.DataGridView1.Item(0, zeile)
                 End If
             Case 1
                 If Me.Text = ("Aufgabe ändern") Then
@@ -55,7 +56,8 @@ Public Class Detail
                     Aufgaben4.DataGridView3.CurrentCell = Aufgaben4.DataGridView3.Item(0, zeile)
 
                 Else
-                    Aufgaben4.DataGridView3.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Dim zeile = Aufgaben4.DataGridView3.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Aufgaben4.DataGridView3.CurrentCell = Aufgaben4.DataGridView3.Item(0, zeile)
                 End If
             Case 2
 
@@ -71,7 +73,8 @@ Public Class Detail
                     Aufgaben4.DataGridView4.CurrentCell = Aufgaben4.DataGridView4.Item(0, zeile)
 
                 Else
-                    Aufgaben4.DataGridView4.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Dim zeile = Aufgaben4.DataGridView4.Rows.Add(TextBox1.Text, TextBox5.Text, ComboBox1.Text, ComboBox3.Text, TextBox4.Text)
+                    Aufgaben4.DataGridView4.CurrentCell = Aufgaben4.DataGridView4.Item(0, zeile)
                 End If
             ' Tab 3 writes to DataGridView5, which is the done list itself. Abfrage_fertig has no
             ' case for it, so finished tasks there stay where they are.

@@ -37,6 +37,16 @@ Public Class AufgabenTests
                    Detail().okbutton.PerformClick()
                    Assert.Equal({"Steuer|20.12.2026|" & zeit & "|Erstellt|Belege"}, Zeilen(fenster.DataGridView3))
                    Assert.Empty(Zeilen(fenster.DataGridView1))
+
+                   ' the toolbar's button fills the status list as well, and a new task saved as
+                   ' Fertig goes to Erledigt itself, leaving the selected task where it is
+                   fenster.ToolStripButton6.PerformClick()
+                   Assert.Equal("Erstellt", Detail().ComboBox3.Text)
+                   Detail().TextBox1.Text = "Post"
+                   Detail().ComboBox3.Text = "Fertig"
+                   Detail().okbutton.PerformClick()
+                   Assert.Equal({"Steuer"}, Zeilen(fenster.DataGridView3).Select(Function(z) z.Split("|"c)(0)))
+                   Assert.Equal({"Post"}, Zeilen(fenster.DataGridView5).Select(Function(z) z.Split("|"c)(0)))
                End Sub)
     End Sub
 
@@ -55,6 +65,13 @@ Public Class AufgabenTests
                    Detail().okbutton.PerformClick()
                    Assert.Equal({"A|15.12.2026|10:00|Erstellt|", "C|15.12.2026|10:00|Erstellt|"}, Zeilen(fenster.DataGridView1))
                    Assert.Equal({"B2|15.12.2026|10:00|Fertig|"}, Zeilen(fenster.DataGridView5))
+
+                   ' a new task's status is one the edit dialog offers too
+                   fenster.neueadresse.PerformClick()
+                   Detail().ComboBox3.SelectedIndex = 4
+                   Detail().okbutton.PerformClick()
+                   fenster.adresseändern.PerformClick()
+                   Assert.Equal("Information", Detail().ComboBox3.Text)
                End Sub)
     End Sub
 
@@ -140,6 +157,12 @@ Public Class AufgabenTests
                    Assert.Equal(2, fenster.TabControl1.SelectedIndex)
                    Assert.Equal({"A|15.12.2026|10:00|Erstellt|"}, Zeilen(fenster.DataGridView4))
                    Assert.Equal("CB", String.Concat(Zeilen(liste).Select(Function(z) z.Split("|"c)(0))))
+
+                   ' dropped below the last row, the task becomes the last one
+                   Ausloesen(liste, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, liste.GetCellDisplayRectangle(0, 0, False).Y + 5, 0))
+                   ziel = liste.PointToScreen(liste.GetCellDisplayRectangle(0, 2, False).Location + New Size(5, 40))
+                   Ausloesen(liste, "OnDragDrop", New DragEventArgs(New DataObject(liste.Rows(0)), 0, ziel.X, ziel.Y, DragDropEffects.Move, DragDropEffects.Move))
+                   Assert.Equal({"B", "C"}, Zeilen(liste).Select(Function(z) z.Split("|"c)(0)))
                End Sub)
     End Sub
 
