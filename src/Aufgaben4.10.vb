@@ -177,15 +177,15 @@ Partial Public Class Aufgaben4
         ' the size from größe.
         Dim font As New Font(RibbonComboBox1.SelectedItem.Text, 10, FontStyle.Regular)
 
-        Dim größe As Single = RibbonComboBox2.SelectedValue
+        Dim größe As Single = RibbonComboBox2.SelectedItem.Text
 
 
         Label4.Font = font
 
-        DataGridView1.DefaultCellStyle.Font = New Font(font, größe)
-        DataGridView3.DefaultCellStyle.Font = New Font(font, größe)
-        DataGridView4.DefaultCellStyle.Font = New Font(font, größe)
-        DataGridView5.DefaultCellStyle.Font = New Font(font, größe)
+        DataGridView1.DefaultCellStyle.Font = New Font(font.FontFamily, größe)
+        DataGridView3.DefaultCellStyle.Font = New Font(font.FontFamily, größe)
+        DataGridView4.DefaultCellStyle.Font = New Font(font.FontFamily, größe)
+        DataGridView5.DefaultCellStyle.Font = New Font(font.FontFamily, größe)
 
     End Sub
 

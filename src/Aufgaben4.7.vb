@@ -160,11 +160,13 @@ Partial Public Class Aufgaben4
         Next
     End Sub
     ''' <summary>
-    ''' Every tick runs the full check, so a reminder shows again on any later tick where the same
-    ''' condition still holds.
+    ''' While the bell is on, every tick runs the full check, so a reminder shows again on any later
+    ''' tick where the same condition still holds.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        erinnerung(sender, e)
+        If RibbonButton15.Checked = True Then
+            erinnerung(sender, e)
+        End If
     End Sub
     ''' <summary>
     ''' Runs a check on demand, but only while RibbonButton15 is checked.

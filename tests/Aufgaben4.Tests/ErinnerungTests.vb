@@ -43,7 +43,14 @@ Public Class ErinnerungTests
                    Assert.True(fenster.RibbonComboBox5.Enabled)
                    fenster.RibbonComboBox5.SelectedItem = fenster.RibbonButton16
                    Antworte(DialogResult.OK, DialogResult.OK)
-                   fenster.Timer2.GetType().GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fenster.Timer2, {EventArgs.Empty})
+                   Dim ticken = Sub() fenster.Timer2.GetType().GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fenster.Timer2, {EventArgs.Empty})
+                   ticken()
+                   Assert.Equal({"Zahnarzt ist in 15 Min. fällig"}, Meldungen)
+
+                   ' with the bell off the timer reminds no more
+                   fenster.RibbonButton15.PerformClick()
+                   Antworte(DialogResult.OK)
+                   ticken()
                    Assert.Equal({"Zahnarzt ist in 15 Min. fällig"}, Meldungen)
                End Sub)
     End Sub

@@ -26,7 +26,9 @@ Public Class FormatTests
                    Assert.Equal("DejaVu Sans Mono", fenster.DataGridView1.DefaultCellStyle.Font.Name)
 
                    fenster.RibbonComboBox1.SelectedItem = fenster.RibbonComboBox1.DropDownItems.First(Function(i) i.Text = "DejaVu Sans")
-                   Assert.Equal("DejaVu Sans", fenster.DataGridView5.DefaultCellStyle.Font.Name)
+                   ' the family from the font box, the size the size box shows (14 from the dialog), no style
+                   Dim schrift = fenster.DataGridView5.DefaultCellStyle.Font
+                   Assert.Equal({"DejaVu Sans", "14", "Regular"}, {schrift.Name, CStr(schrift.Size), schrift.Style.ToString()})
 
                    fenster.FontDialog1.Font = New Font("DejaVu Serif", 16)
                    Antworte(DialogResult.OK)
