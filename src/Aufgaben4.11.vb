@@ -187,6 +187,10 @@ Partial Public Class Aufgaben4
             If tabRec.Contains(point) Then
                 ' The tab under the drop point becomes the visible tab even when no row is moved.
                 TabControl1.SelectedIndex = i
+                ' Only a task moves: with no current row or the new-row line current in the source
+                ' grid, nothing is added to the target or removed from the source.
+                Dim quelle As DataGridView = Choose(tapindex + 1, DataGridView1, DataGridView3, DataGridView4, DataGridView5)
+                If quelle.CurrentRow Is Nothing OrElse quelle.CurrentRow.IsNewRow Then Exit Sub
 
                 ' Tab index to grid: 0 is DataGridView1, 1 is DataGridView3, 2 is DataGridView4, 3
                 ' is DataGridView5. Each block moves the current row of the source grid into the
@@ -524,8 +528,8 @@ Partial Public Class Aufgaben4
 
     Private Sub TabControl1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TabControl1.DragEnter
         ' Setting Effect is what lets the drop happen. With the default None, DragDrop would never
-        ' be raised on the tab control. Any data format is accepted.
-        e.Effect = DragDropEffects.All
+        ' be raised on the tab control. Only a dragged task row is accepted.
+        e.Effect = If(e.Data.GetDataPresent(GetType(DataGridViewRow)), DragDropEffects.All, DragDropEffects.None)
     End Sub
 
 #End Region

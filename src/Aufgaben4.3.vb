@@ -62,6 +62,8 @@ Partial Public Class Aufgaben4
         Detail.ComboBox1.Items.Insert(0, TimeValue(Now))
         Detail.ComboBox1.SelectedIndex = 0
         Detail.ComboBox2.SelectedIndex = 0
+        ' Emptied first, so a window still open from an earlier click lists each status once.
+        Detail.ComboBox3.Items.Clear()
         Select Case langu
             Case "englisch"
                 Detail.ComboBox3.Items.Add("New")
@@ -76,6 +78,7 @@ Partial Public Class Aufgaben4
                 Detail.ComboBox3.Items.Add("Fertig")
                 Detail.ComboBox3.Items.Add("Abgebrochen")
                 Detail.ComboBox3.Items.Add("Information")
+                Detail.Text = "Neue Aufgabe"
         End Select
         ' Defaults the status to its first entry, "New" or "Erstellt".
         Detail.ComboBox3.SelectedIndex = 0
@@ -86,20 +89,21 @@ Partial Public Class Aufgaben4
     ''' </summary>
     Private Sub adresseändern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adresseändern.Click
 
-
+        ' Without a current row in the open tab's list there is no task to edit.
+        If Choose(TabControl1.SelectedIndex + 1, DataGridView1, DataGridView3, DataGridView4, DataGridView5).CurrentRow Is Nothing Then Exit Sub
         Select Case langu
             Case "englisch"
                 Detail.Text = "Change task"
             Case Else
                 Detail.Text = "Aufgabe ändern"
         End Select
-        ' Errors after this point are skipped. Without a current row, the reads below fail and the
-        ' fields keep their earlier contents.
+        ' Errors after this point are skipped.
         On Error Resume Next
         Detail.Show()
         tapindex = TabControl1.SelectedIndex
         ' The status entries are added before column 3 is copied into ComboBox3, so a matching
-        ' entry can already be in the list when its text is set.
+        ' entry can already be in the list when its text is set; each once, as the list is emptied.
+        Detail.ComboBox3.Items.Clear()
         Select Case langu
             Case "englisch"
                 Detail.ComboBox3.Items.Add("New")
@@ -280,9 +284,8 @@ Partial Public Class Aufgaben4
         Select Case tapindex
             Case 0
                 daten = DataGridView1.CurrentRow.Cells(0).Value
-                ' c is still 0 here, so this takes the row of the first entry in SelectedCells.
-                ' The ID shown in the question comes from CurrentRow.
-                c = DataGridView1.SelectedCells(c).RowIndex
+                ' The row deleted is the current row, whose task the question names.
+                c = DataGridView1.CurrentRow.Index
 
                 Select Case langu
                     Case "englisch"
@@ -297,7 +300,7 @@ Partial Public Class Aufgaben4
             Case 1
 
                 daten = DataGridView3.CurrentRow.Cells(0).Value
-                c = DataGridView3.SelectedCells(c).RowIndex
+                c = DataGridView3.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
                         umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
@@ -310,7 +313,7 @@ Partial Public Class Aufgaben4
             Case 2
 
                 daten = DataGridView4.CurrentRow.Cells(0).Value
-                c = DataGridView4.SelectedCells(c).RowIndex
+                c = DataGridView4.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
                         umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
@@ -323,7 +326,7 @@ Partial Public Class Aufgaben4
             Case 3
 
                 daten = DataGridView5.CurrentRow.Cells(0).Value
-                c = DataGridView5.SelectedCells(c).RowIndex
+                c = DataGridView5.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
                         umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")

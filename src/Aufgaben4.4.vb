@@ -47,7 +47,7 @@ Partial Public Class Aufgaben4
 
         RibbonComboBox2.SelectedItem = item1
         ' The sizes are 8, 10, 12, 14, 16, 18 and 20, so index 2 selects 12. This also raises
-        ' SelectedIndexChanged and reapplies the font to DataGridView1, 3 and 4.
+        ' SelectedIndexChanged and reapplies the font to all four grids.
         ToolStripComboBox2.SelectedIndex = 2
 
         ' All four grids get the same five widths. Each grid must have at least five columns, and
@@ -180,13 +180,15 @@ Partial Public Class Aufgaben4
     Private Sub ToolStripComboBox1_Changed(sender As Object, e As EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
         Dim schriftFamilie As String
         Dim schriftGroesse As Integer
+        ' CInt fails on empty or non-numeric text in ToolStripComboBox2; the error is skipped, the
+        ' size stays 0, no font can be made at size 0 and the grids keep their fonts.
+        On Error Resume Next
         schriftFamilie = ToolStripComboBox1.Text
-        ' ToolStripComboBox2 must hold a whole number when this runs, because CInt raises an error
-        ' on empty or non-numeric text and this handler does not trap errors.
         schriftGroesse = CInt(ToolStripComboBox2.Text)
         DataGridView1.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
         DataGridView3.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
         DataGridView4.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
+        DataGridView5.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
     End Sub
 
     Private Sub ToolStripComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripComboBox2.SelectedIndexChanged
@@ -199,6 +201,7 @@ Partial Public Class Aufgaben4
         DataGridView1.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
         DataGridView3.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
         DataGridView4.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
+        DataGridView5.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
     End Sub
 
     Private Sub LöschenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LöschenToolStripMenuItem.Click

@@ -24,7 +24,7 @@ Partial Public Class Aufgaben4
         On Error Resume Next
         With SaveFileDialog1
             .Filter = "Textdokument (*.txt)|*.txt|WordPad-Dokument (*.rtf)|*.rtf|" & _
-           "OpenOffice-Dokument (*.odt)|*.odt|Excel-Dokument (*.xlsx)|*.xlsx|Word-Dokument (*.docx)|*.doc|Alle Dateien (*.*)|*.*"
+           "OpenOffice-Dokument (*.odt)|*.odt|Excel-Dokument (*.xlsx)|*.xlsx|Word-Dokument (*.docx)|*.docx|Alle Dateien (*.*)|*.*"
             .FilterIndex = 1
 
             ' Cleared so that the dialog does not offer the name from a previous save.
@@ -34,12 +34,14 @@ Partial Public Class Aufgaben4
 
             .Title = "Speichern unter"
 
-            .ShowDialog()
+            ' Cancel saves nothing and leaves the shown and the stored file name as they are.
+            If .ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         End With
 
 
-        GridboxSave(DataGridView1, SaveFileDialog1.FileName)
+        ' A list that could not be written is not shown or stored as saved.
+        If Not GridboxSave(DataGridView1, SaveFileDialog1.FileName) Then Exit Sub
 
         ToolStripStatusLabel1.Text = SaveFileDialog1.FileName
 
@@ -109,11 +111,11 @@ Partial Public Class Aufgaben4
             For i = 0 To DataGridView1.Rows.Count - 2
 
 
-                _StreamWriter.Write(DataGridView1.Rows(i).Cells(0).Value & ";")
-                _StreamWriter.Write(DataGridView1.Rows(i).Cells(1).Value & ";")
-                _StreamWriter.Write(DataGridView1.Rows(i).Cells(2).Value & ";")
-                _StreamWriter.Write(DataGridView1.Rows(i).Cells(3).Value & ";")
-                _StreamWriter.Write(DataGridView1.Rows(i).Cells(4).Value & ";" & vbCrLf)
+                _StreamWriter.Write(Feld(DataGridView1.Rows(i).Cells(0).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView1.Rows(i).Cells(1).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView1.Rows(i).Cells(2).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView1.Rows(i).Cells(3).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView1.Rows(i).Cells(4).Value) & ";" & vbCrLf)
 
 
             Next i
@@ -132,11 +134,11 @@ Partial Public Class Aufgaben4
             For z = 0 To DataGridView3.Rows.Count - 2
 
 
-                _StreamWriter.Write(DataGridView3.Rows(z).Cells(0).Value & ";")
-                _StreamWriter.Write(DataGridView3.Rows(z).Cells(1).Value & ";")
-                _StreamWriter.Write(DataGridView3.Rows(z).Cells(2).Value & ";")
-                _StreamWriter.Write(DataGridView3.Rows(z).Cells(3).Value & ";")
-                _StreamWriter.Write(DataGridView3.Rows(z).Cells(4).Value & ";" & vbCrLf)
+                _StreamWriter.Write(Feld(DataGridView3.Rows(z).Cells(0).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView3.Rows(z).Cells(1).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView3.Rows(z).Cells(2).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView3.Rows(z).Cells(3).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView3.Rows(z).Cells(4).Value) & ";" & vbCrLf)
 
             Next z
 
@@ -153,11 +155,11 @@ Partial Public Class Aufgaben4
 
             For o = 0 To DataGridView4.Rows.Count - 2
 
-                _StreamWriter.Write(DataGridView4.Rows(o).Cells(0).Value & ";")
-                _StreamWriter.Write(DataGridView4.Rows(o).Cells(1).Value & ";")
-                _StreamWriter.Write(DataGridView4.Rows(o).Cells(2).Value & ";")
-                _StreamWriter.Write(DataGridView4.Rows(o).Cells(3).Value & ";")
-                _StreamWriter.Write(DataGridView4.Rows(o).Cells(4).Value & ";" & vbCrLf)
+                _StreamWriter.Write(Feld(DataGridView4.Rows(o).Cells(0).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView4.Rows(o).Cells(1).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView4.Rows(o).Cells(2).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView4.Rows(o).Cells(3).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView4.Rows(o).Cells(4).Value) & ";" & vbCrLf)
 
             Next o
 
@@ -175,11 +177,11 @@ Partial Public Class Aufgaben4
             For p = 0 To DataGridView5.Rows.Count - 2
 
 
-                _StreamWriter.Write(DataGridView5.Rows(p).Cells(0).Value & ";")
-                _StreamWriter.Write(DataGridView5.Rows(p).Cells(1).Value & ";")
-                _StreamWriter.Write(DataGridView5.Rows(p).Cells(2).Value & ";")
-                _StreamWriter.Write(DataGridView5.Rows(p).Cells(3).Value & ";")
-                _StreamWriter.Write(DataGridView5.Rows(p).Cells(4).Value & ";" & vbCrLf)
+                _StreamWriter.Write(Feld(DataGridView5.Rows(p).Cells(0).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView5.Rows(p).Cells(1).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView5.Rows(p).Cells(2).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView5.Rows(p).Cells(3).Value) & ";")
+                _StreamWriter.Write(Feld(DataGridView5.Rows(p).Cells(4).Value) & ";" & vbCrLf)
 
 
             Next p
@@ -250,8 +252,11 @@ Partial Public Class Aufgaben4
             ' The settings are saved inside the Try block. They persist only when the whole list
             ' was written without an exception.
             My.Settings.Save()
+            bSaveResult = True
 
         Catch ex As Exception
+            ' The list was not written, or not whole: the user is told, and False goes back.
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         Finally
 
@@ -261,7 +266,36 @@ Partial Public Class Aufgaben4
             End If
 
         End Try
+        Return bSaveResult
 
+    End Function
+
+    ''' <summary>
+    ''' A cell as a list or export file holds it: a value with ";", a quote or a line break is put
+    ''' in quotes, its quotes doubled, so that it reads back as one cell.
+    ''' </summary>
+    Private Shared Function Feld(ByVal wert As Object) As String
+        Dim text As String = Convert.ToString(wert)
+        If text.IndexOfAny({";"c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return text
+        Return """" & text.Replace("""", """""") & """"
+    End Function
+
+    ''' <summary>
+    ''' The cells of the next task line of a list file, a quoted cell (see Feld) taken whole. A line
+    ''' that does not parse as quoted, as a list saved before may hold, is split at each ";".
+    ''' </summary>
+    Private Function Felder(ByVal zeilen As FileIO.TextFieldParser) As String()
+        Try
+            Return zeilen.ReadFields()
+        Catch ex As FileIO.MalformedLineException
+            Return Split(zeilen.ErrorLine, ";")
+        End Try
+    End Function
+
+    ''' <summary>The reader of a list file's task lines, after its eight title and count lines.</summary>
+    Private Function Zeilenleser(ByVal datei As StreamReader) As FileIO.TextFieldParser
+        Zeilenleser = New FileIO.TextFieldParser(datei) With {.TrimWhiteSpace = False}
+        Zeilenleser.SetDelimiters(";")
     End Function
 
 
@@ -410,6 +444,13 @@ Partial Public Class Aufgaben4
         DataGridView4.Columns(4).Width = 170
         DataGridView4.Columns(5).Width = 100
 
+        DataGridView5.Columns(0).Width = 175
+        DataGridView5.Columns(1).Width = 170
+        DataGridView5.Columns(2).Width = 170
+        DataGridView5.Columns(3).Width = 150
+        DataGridView5.Columns(4).Width = 170
+        DataGridView5.Columns(5).Width = 100
+
         Dim fontfamily As String = "Arial"
         Dim groesse As Integer = 12
         ' The grid Font is bold. The DefaultCellStyle fonts below make the cells regular, while
@@ -477,17 +518,6 @@ Partial Public Class Aufgaben4
     Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÖffnenToolStripMenuItem.Click
         On Error Resume Next
 
-        DataGridView1.Rows.Clear()
-        DataGridView3.Rows.Clear()
-        DataGridView4.Rows.Clear()
-        DataGridView5.Rows.Clear()
-        ' Reload discards settings changed in memory since the last save, so the values applied
-        ' below come from the saved settings.
-        My.Settings.Reload()
-        ' Resets headers, fonts and widths first. The values from the file and the settings then
-        ' override these defaults.
-        NeuToolStripMenuItem_Click(sender, e)
-
         Dim schrift As String
 
         Dim background0, background1, background2, background3 As Color
@@ -498,12 +528,23 @@ Partial Public Class Aufgaben4
             openFileDialog1.Filter = "Textdokument (*.txt)|*.txt|WordPad-Dokument (*.rtf)|*.rtf|" & _
            "OpenOffice Dokument (*.odt)|*.odt|Excel Dokument (*.xlsx)|*.xlsx|Word Dokument (*.docx)|*.docx|Alle Dateien (*.*)|*.*"
 
-            ' On cancel the grids stay cleared and the settings below are not applied.
+            ' On cancel the open list stays as it is and the settings below are not applied.
             If openFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
                 'Abbrechen
                 Return
 
             End If
+
+            DataGridView1.Rows.Clear()
+            DataGridView3.Rows.Clear()
+            DataGridView4.Rows.Clear()
+            DataGridView5.Rows.Clear()
+            ' Reload discards settings changed in memory since the last save, so the values applied
+            ' below come from the saved settings.
+            My.Settings.Reload()
+            ' Resets headers, fonts and widths first. The values from the file and the settings then
+            ' override these defaults.
+            NeuToolStripMenuItem_Click(sender, e)
 
             If System.IO.File.Exists(openFileDialog1.FileName) Then
 
@@ -554,6 +595,7 @@ Partial Public Class Aufgaben4
                 Zeile_2 = objStreamReader.ReadLine
                 Zeile_3 = objStreamReader.ReadLine
                 Zeile_4 = objStreamReader.ReadLine
+                Dim zeilen As FileIO.TextFieldParser = Zeilenleser(objStreamReader)
 
                 Dim wert_Aa, wert_Ab, wert_Ac, wert_Ad As Integer
                 Dim zeile_Aa As String
@@ -564,11 +606,10 @@ Partial Public Class Aufgaben4
                 ' reader stays aligned for the next grid. Under Option Strict Off the count line
                 ' is converted from text to a number for the loop bound.
                 For wert_Aa = 1 To Zeile_1
-                    zeile_Aa = objStreamReader.ReadLine
-                    Werte_Aa = Split(zeile_Aa, ";")
-                    ' Every saved line ends with ";", so Split returns one item more than the
-                    ' cells written. For example, "a;b;c;d;e;" gives six items, and the last one
-                    ' is "". ReDim Preserve fits them to the grid's columns.
+                    Werte_Aa = Felder(zeilen)
+                    ' Every saved line ends with ";", so there is one item more than the cells
+                    ' written. For example, "a;b;c;d;e;" gives six items, and the last one is "".
+                    ' ReDim Preserve fits them to the grid's columns.
                     ReDim Preserve Werte_Aa(DataGridView1.Columns.Count - 1)
                     DataGridView1.Rows.Add(Werte_Aa)
                 Next wert_Aa
@@ -578,8 +619,7 @@ Partial Public Class Aufgaben4
 
 
                 For wert_Ab = 1 To Zeile_2
-                    zeile_Ab = objStreamReader.ReadLine
-                    Werte_Ab = Split(zeile_Ab, ";")
+                    Werte_Ab = Felder(zeilen)
                     ReDim Preserve Werte_Ab(DataGridView3.Columns.Count - 1)
                     DataGridView3.Rows.Add(Werte_Ab)
 
@@ -589,8 +629,7 @@ Partial Public Class Aufgaben4
                 Dim Werte_Ac() As String
 
                 For wert_Ac = 1 To Zeile_3
-                    zeile_Ac = objStreamReader.ReadLine
-                    Werte_Ac = Split(zeile_Ac, ";")
+                    Werte_Ac = Felder(zeilen)
                     ReDim Preserve Werte_Ac(DataGridView4.Columns.Count - 1)
                     DataGridView4.Rows.Add(Werte_Ac)
 
@@ -600,8 +639,7 @@ Partial Public Class Aufgaben4
                 Dim Werte_Ad() As String
 
                 For wert_Ad = 1 To Zeile_4
-                    zeile_Ad = objStreamReader.ReadLine
-                    Werte_Ad = Split(zeile_Ad, ";")
+                    Werte_Ad = Felder(zeilen)
                     ReDim Preserve Werte_Ad(DataGridView5.Columns.Count - 1)
                     DataGridView5.Rows.Add(Werte_Ad)
 

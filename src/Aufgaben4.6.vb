@@ -6,7 +6,7 @@ Partial Public Class Aufgaben4
 
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         ' With Resume Next, each failing statement is skipped and the next one runs. The registry
-        ' values below are still written when saving fails.
+        ' values below are written only after the list was saved here; Speichern unter writes its own.
         On Error Resume Next
         ' An empty status label means no file path is known yet.
         If ToolStripStatusLabel1.Text <> "" Then
@@ -16,12 +16,13 @@ Partial Public Class Aufgaben4
             With SaveFileDialog1
                 .Filter = "Textdateien (*.txt)|*.txt|Worddateien (*.doc)|*.doc|Alle Dateien (*.*)|*.*"
                 ' The file name comes from the status label, not from a dialog shown here.
-                Call GridboxSave(DataGridView1, SaveFileDialog1.FileName)
+                If Not GridboxSave(DataGridView1, SaveFileDialog1.FileName) Then Exit Sub
                 My.Settings.Save()
             End With
         Else
             'Wenn ToolStripStatusLabel leer ist dann gilt Speichern als Speichern unter und es wird der FileDialog aufgerufen
             SpeichernUnterToolStripMenuItem_Click(sender, e)
+            Exit Sub
         End If
         'Neuen Pfad in Registry Speichern
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Dateiname", SaveFileDialog1.FileName)
@@ -38,7 +39,8 @@ Partial Public Class Aufgaben4
 
     Private Sub HintergrunfarbeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HintergrunfarbeToolStripMenuItem.Click
         On Error Resume Next
-        ColorDialog1.ShowDialog()
+        ' Cancel leaves the header colours as they are.
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' The colour is read after the dialog closes and goes only to the grid on the active tab.
         tapindex = TabControl1.SelectedIndex
         ' The tab index picks the grid: 0 is DataGridView1, 1 is DataGridView3, 2 is DataGridView4
@@ -165,8 +167,8 @@ Partial Public Class Aufgaben4
                 Dim wert4 As Object
                 Dim wert5 As Object
                 rindex = DataGridView1.CurrentRow.Index
-                ' Row 0 has no row above it, so nothing moves.
-                If rindex = 0 Then Exit Sub
+                ' Row 0 has no row above it, and the new-row line holds no task, so nothing moves.
+                If rindex = 0 OrElse DataGridView1.CurrentRow.IsNewRow Then Exit Sub
                 wert1 = DataGridView1.CurrentRow.Cells(0).Value
                 wert2 = DataGridView1.CurrentRow.Cells(1).Value
                 wert3 = DataGridView1.CurrentRow.Cells(2).Value
@@ -188,7 +190,7 @@ Partial Public Class Aufgaben4
                 Dim wert4 As Object
                 Dim wert5 As Object
                 rindex = DataGridView3.CurrentRow.Index
-                If rindex = 0 Then Exit Sub
+                If rindex = 0 OrElse DataGridView3.CurrentRow.IsNewRow Then Exit Sub
                 wert1 = DataGridView3.CurrentRow.Cells(0).Value
                 wert2 = DataGridView3.CurrentRow.Cells(1).Value
                 wert3 = DataGridView3.CurrentRow.Cells(2).Value
@@ -205,7 +207,7 @@ Partial Public Class Aufgaben4
                 Dim wert4 As Object
                 Dim wert5 As Object
                 rindex = DataGridView4.CurrentRow.Index
-                If rindex = 0 Then Exit Sub
+                If rindex = 0 OrElse DataGridView4.CurrentRow.IsNewRow Then Exit Sub
                 wert1 = DataGridView4.CurrentRow.Cells(0).Value
                 wert2 = DataGridView4.CurrentRow.Cells(1).Value
                 wert3 = DataGridView4.CurrentRow.Cells(2).Value
@@ -222,7 +224,7 @@ Partial Public Class Aufgaben4
                 Dim wert4 As Object
                 Dim wert5 As Object
                 rindex = DataGridView5.CurrentRow.Index
-                If rindex = 0 Then Exit Sub
+                If rindex = 0 OrElse DataGridView5.CurrentRow.IsNewRow Then Exit Sub
                 wert1 = DataGridView5.CurrentRow.Cells(0).Value
                 wert2 = DataGridView5.CurrentRow.Cells(1).Value
                 wert3 = DataGridView5.CurrentRow.Cells(2).Value

@@ -36,7 +36,7 @@ Partial Public Class Aufgaben4
         Dim i As Object
         Dim j As Object
         Dim k As Object
-        For i = 0 To DataGridView1.RowCount
+        For i = 0 To DataGridView1.RowCount - 1
             j = DataGridView1.Item(1, i).Value
             k = DataGridView1.Item(2, i).Value
             tips = DataGridView1.Item(0, i).Value
@@ -44,7 +44,9 @@ Partial Public Class Aufgaben4
             delta = DateDiff(DateInterval.Day, hts, j)
             ' The result is the current time minus the due time, in whole minutes. For example, if
             ' the entry is due at 10:15 and it is now 10:01, the result is -14, which triggers the
-            ' 15-minute reminder. A result of -29 triggers the 30-minute one.
+            ' 15-minute reminder. A result of -29 triggers the 30-minute one. A time that is no
+            ' time leaves zeit empty, not at the row before's value.
+            zeit = Nothing
             zeit = DateDiff(DateInterval.Minute, k, jzt)
             If IsDate(j) = True Then
                 ' Only entries dated today raise a reminder. Earlier and later dates give a
@@ -83,12 +85,13 @@ Partial Public Class Aufgaben4
         Next
         ' Same checks as for DataGridView1. Keep the three loops in step when changing texts or
         ' settings.
-        For i = 0 To DataGridView3.RowCount
+        For i = 0 To DataGridView3.RowCount - 1
             j = DataGridView3.Item(1, i).Value
             k = DataGridView3.Item(2, i).Value
             tips = DataGridView3.Item(0, i).Value
 
             delta = DateDiff(DateInterval.Day, hts, j)
+            zeit = Nothing
             zeit = DateDiff(DateInterval.Minute, k, jzt)
             If IsDate(j) = True Then
                 Select Case delta
@@ -121,12 +124,13 @@ Partial Public Class Aufgaben4
             End If
         Next
         ' Same checks as for DataGridView1.
-        For i = 0 To DataGridView4.RowCount
+        For i = 0 To DataGridView4.RowCount - 1
             j = DataGridView4.Item(1, i).Value
             k = DataGridView4.Item(2, i).Value
             tips = DataGridView4.Item(0, i).Value
 
             delta = DateDiff(DateInterval.Day, hts, j)
+            zeit = Nothing
             zeit = DateDiff(DateInterval.Minute, k, jzt)
             If IsDate(j) = True Then
                 Select Case delta

@@ -301,7 +301,7 @@ Partial Public Class Aufgaben4
         Dim line As String
         ' Ten generic columns are created and the first five are renamed to the task fields. A
         ' line with three fields fills Aufgabe, Datum and Uhrzeit and leaves seven columns empty.
-        ' A line with more than ten fields makes the ItemArray assignment raise an error.
+        ' A line with more than ten fields is cut to its first ten.
         For i = 1 To 10
             dTable.Columns.Add("Link " & i)
         Next
@@ -316,6 +316,7 @@ Partial Public Class Aufgaben4
         Do While sReader.Peek() > -1
             line = sReader.ReadLine()
             Dim split() As String = line.Split(New Char() {";"c})
+            If split.Length > 10 Then ReDim Preserve split(9)
             Dim dRow As DataRow = dTable.NewRow()
             dRow.ItemArray = split
             dTable.Rows.Add(dRow)
@@ -374,14 +375,15 @@ Partial Public Class Aufgaben4
             Select _
             Array.ConvertAll(Of Object, String)(row.Cells.Cast( _
             Of DataGridViewCell).Select(Function(c) c.Value).ToArray(), _
-            Function(o) o.ToString())
+            Function(o) Feld(o))
 
         ' This StreamWriter constructor creates or overwrites the file and writes UTF-8.
         Using w As New System.IO.StreamWriter(fName)
 
 
-            ' Fields are joined with ";" without quoting, so a value that contains a semicolon
-            ' reads back as two fields.
+            ' Fields are joined with ";". Feld has put a value with a semicolon, a quote or a line
+            ' break in quotes and turned an empty cell into empty text, so each value reads back as
+            ' one field.
             w.WriteLine(String.Join(";", columnName))
             For Each line As String() In rowValues
                 w.WriteLine(String.Join(";", line))
@@ -648,21 +650,21 @@ Partial Public Class Aufgaben4
     End Sub
 
     Private Sub DataGridView1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragOver
-        ' Move is accepted for every drag over the grid, whatever data it carries, so DragDrop
-        ' alone decides what happens.
-        e.Effect = DragDropEffects.Move
+        ' Move is accepted only for a dragged task row; a file or text from another program is
+        ' refused, so DragDrop never removes a row for it.
+        e.Effect = If(e.Data.GetDataPresent(GetType(DataGridViewRow)), DragDropEffects.Move, DragDropEffects.None)
     End Sub
 
     Private Sub DataGridView3_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView3.DragOver
-        e.Effect = DragDropEffects.Move
+        e.Effect = If(e.Data.GetDataPresent(GetType(DataGridViewRow)), DragDropEffects.Move, DragDropEffects.None)
     End Sub
 
     Private Sub DataGridView4_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView4.DragOver
-        e.Effect = DragDropEffects.Move
+        e.Effect = If(e.Data.GetDataPresent(GetType(DataGridViewRow)), DragDropEffects.Move, DragDropEffects.None)
     End Sub
 
     Private Sub DataGridView5_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView5.DragOver
-        e.Effect = DragDropEffects.Move
+        e.Effect = If(e.Data.GetDataPresent(GetType(DataGridViewRow)), DragDropEffects.Move, DragDropEffects.None)
     End Sub
 
     Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown, DataGridView3.MouseDown, DataGridView4.MouseDown, DataGridView5.MouseDown

@@ -244,24 +244,22 @@ Partial Public Class Aufgaben4
             zeile2 = sr.ReadLine
             zeile3 = sr.ReadLine
             zeile4 = sr.ReadLine
+            Dim zeilen As FileIO.TextFieldParser = Zeilenleser(sr)
 
 
             Dim array(), neuezeile, neuezeile2, neuezeile3, neuezeile4 As String
             Dim i, x As Integer
-            ' Each row line is split on ";" and each piece fills one cell, fitted to the grid's
-            ' columns. For example, "A;B;;D" gives five cells, the third and the fifth empty.
+            ' Each row line is split into its cells (see Felder) and each piece fills one cell, fitted
+            ' to the grid's columns. For example, "A;B;;D" gives five cells, the third and the fifth
+            ' empty.
             For i = 1 To zeile1
-                neuezeile = sr.ReadLine
-
-                array = Split(neuezeile, ";")
+                array = Felder(zeilen)
                 ReDim Preserve array(DataGridView1.Columns.Count - 1)
                 Me.DataGridView1.Rows.Add(array)
             Next i
 
             For x = 1 To zeile2
-                neuezeile2 = sr.ReadLine
-
-                array = Split(neuezeile2, ";")
+                array = Felder(zeilen)
                 ReDim Preserve array(DataGridView3.Columns.Count - 1)
                 Me.DataGridView3.Rows.Add(array)
             Next x
@@ -270,17 +268,13 @@ Partial Public Class Aufgaben4
             Dim I3 As Integer
 
             For I2 = 1 To zeile3
-                neuezeile3 = sr.ReadLine
-
-                array = Split(neuezeile3, ";")
+                array = Felder(zeilen)
                 ReDim Preserve array(DataGridView4.Columns.Count - 1)
                 Me.DataGridView4.Rows.Add(array)
             Next I2
 
             For I3 = 1 To zeile4
-                neuezeile4 = sr.ReadLine
-
-                array = Split(neuezeile4, ";")
+                array = Felder(zeilen)
                 ReDim Preserve array(DataGridView5.Columns.Count - 1)
                 Me.DataGridView5.Rows.Add(array)
             Next I3
@@ -310,7 +304,7 @@ Partial Public Class Aufgaben4
             If My.Settings.ton = "aus" Then
 
                 RibbonButton43.Checked = True
-                RibbonComboBox5.Enabled = False
+                RibbonComboBox5.Enabled = RibbonButton15.Checked
                 RibbonButton43.Image = My.Resources._1453764859_Music2
             End If
 
@@ -394,12 +388,18 @@ Partial Public Class Aufgaben4
         vinstalliert = My.Application.Info.Version.ToString
 
         vaktuellinweb = wc.DownloadString("http://mellezo.lima-city.de/Aufgaben/Version.txt ")
+        ' Without the version from the web nothing can be compared; the user is told why.
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Update")
+            Exit Sub
+        End If
 
 
         ' The downloaded version text is kept in vaktuell.
         vaktuell = vaktuellinweb
 
-        If vaktuellinweb > vinstalliert Then
+        ' Compared as version numbers, part by part, so 10.0.0.0 is newer than 4.0.0.0.
+        If New Version(vaktuellinweb) > New Version(vinstalliert) Then
 
             Update1.Show()
 

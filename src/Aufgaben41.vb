@@ -212,9 +212,9 @@ Partial Public Class Aufgaben4
     Private Sub SchriftfarbeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SchriftfarbeToolStripMenuItem.Click
         On Error Resume Next
         Dim farbDialog As New ColorDialog()
-        ' After Cancel, ColorDialog1.Color keeps its previous value, and all four grids are set to
-        ' it, including DataGridView5, whose default is dark grey.
-        ColorDialog1.ShowDialog()
+        ' Cancel leaves the font colours as they are. OK sets all four grids to the colour chosen,
+        ' including DataGridView5, whose default is dark grey.
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         DataGridView1.DefaultCellStyle.ForeColor = ColorDialog1.Color
         DataGridView3.DefaultCellStyle.ForeColor = ColorDialog1.Color
@@ -337,6 +337,10 @@ Partial Public Class Aufgaben4
         ' position from one page to the next and is set back to 0 only when a grid has been
         ' printed to its end.
         Static RowToPrint As Integer = 0
+        ' Liste is the grid RowToPrint belongs to, 0 to 3 for DataGridView1, 3, 4 and 5. A page
+        ' goes on with that grid and skips the grids before it; when the last grid is done, the
+        ' next print starts again with the first.
+        Static Liste As Integer = 0
         MorePages = False
 
         ' cw is sized from DataGridView1's column count and is reused for the other three grids,
@@ -348,7 +352,7 @@ Partial Public Class Aufgaben4
         Next
         ' The loop stops one short of Rows.Count, leaving out the last row, which in a grid that
         ' allows adding is the empty new row.
-        While RowToPrint < DataGridView1.Rows.Count - 1
+        While Liste = 0 AndAlso RowToPrint < DataGridView1.Rows.Count - 1
 
             ' The header is drawn only when RowToPrint is 0, so a grid that continues onto a new
             ' page gets no repeated header.
@@ -390,8 +394,9 @@ Partial Public Class Aufgaben4
         End While
         If MorePages = True Then
             e.HasMorePages = True
-        Else
+        ElseIf Liste = 0 Then
             RowToPrint = 0
+            Liste = 1
         End If
 
         ' topmargin is not reset between grids, so the next grid continues below the previous one
@@ -399,7 +404,7 @@ Partial Public Class Aufgaben4
         For i = 0 To cw.Length - 1
             cw(i) = DataGridView3.Columns(i).Width()
         Next
-        While RowToPrint < DataGridView3.Rows.Count - 1
+        While Liste = 1 AndAlso RowToPrint < DataGridView3.Rows.Count - 1
 
             If RowToPrint = 0 Then
                 For IDr = 0 To DataGridView3.Columns.Count - 1
@@ -432,14 +437,15 @@ Partial Public Class Aufgaben4
         End While
         If MorePages = True Then
             e.HasMorePages = True
-        Else
+        ElseIf Liste = 1 Then
             RowToPrint = 0
+            Liste = 2
         End If
 
         For i = 0 To cw.Length - 1
             cw(i) = DataGridView4.Columns(i).Width()
         Next
-        While RowToPrint < DataGridView4.Rows.Count - 1
+        While Liste = 2 AndAlso RowToPrint < DataGridView4.Rows.Count - 1
 
             If RowToPrint = 0 Then
                 For IDr = 0 To DataGridView4.Columns.Count - 1
@@ -455,7 +461,7 @@ Partial Public Class Aufgaben4
             End If
 
             For IDr = 0 To DataGridView4.Columns.Count - 1
-                If DataGridView1.Columns(IDr).Visible = True Then
+                If DataGridView4.Columns(IDr).Visible = True Then
                     Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView4.Rows(RowToPrint).Height)
                     e.Graphics.DrawRectangle(Pens.Black, cr)
                     e.Graphics.DrawString(DataGridView4.Rows(RowToPrint).Cells(IDr).Value.ToString(), cellFont, Brushes.Black, cr, sf)
@@ -474,14 +480,15 @@ Partial Public Class Aufgaben4
         End While
         If MorePages = True Then
             e.HasMorePages = True
-        Else
+        ElseIf Liste = 2 Then
             RowToPrint = 0
+            Liste = 3
         End If
 
         For i = 0 To cw.Length - 1
             cw(i) = DataGridView5.Columns(i).Width()
         Next
-        While RowToPrint < DataGridView5.Rows.Count - 1
+        While Liste = 3 AndAlso RowToPrint < DataGridView5.Rows.Count - 1
 
             If RowToPrint = 0 Then
                 For IDr = 0 To DataGridView5.Columns.Count - 1
@@ -515,8 +522,9 @@ Partial Public Class Aufgaben4
         End While
         If MorePages = True Then
             e.HasMorePages = True
-        Else
+        ElseIf Liste = 3 Then
             RowToPrint = 0
+            Liste = 0
         End If
 
         Return Nothing

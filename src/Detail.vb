@@ -243,10 +243,10 @@ Public Class Detail
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         OpenFileDialog1.Filter = "Grafik Dateien |*.jpg; *.gif;*.bmp|JPG Dateien (*.jpg)|*.jpg|Gif Dateien (*.gif)|*.gif|Bitmap Dateien (*.bmp)|*.bmp|PNG Dateien (*.png)|*.png|Alle Dateien (*.*)|*.*"
-        ' FileName is cleared first, so a cancelled dialog leaves an empty path in ImageLocation
-        ' and TextBox9 instead of the previous one.
+        ' FileName is cleared first, so the dialog offers no earlier name. Cancel keeps the picture
+        ' and its path.
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         Me.PictureBox1.ImageLocation = Me.OpenFileDialog1.FileName
         TextBox9.Text = PictureBox1.ImageLocation
@@ -356,11 +356,10 @@ Public Class Detail
         Me.NumericUpDown2.Visible = True
         Dim links
         ' For "10:30" this gives 10 and 30. For an unpadded hour like "9:30" the two characters
-        ' are "9:", which does not convert. The error is skipped and the hour spinner keeps its
-        ' old value.
+        ' are "9:", which is no number, so the hour is its first character alone.
         links = Microsoft.VisualBasic.Left(Me.ComboBox1.Text, 2)
-        If links < 10 Then
-            links = Microsoft.VisualBasic.Left(Me.ComboBox1.Text, 2)
+        If Not IsNumeric(links) Then
+            links = Microsoft.VisualBasic.Left(Me.ComboBox1.Text, 1)
         End If
 
         Dim rechts = Microsoft.VisualBasic.Right(Me.ComboBox1.Text, 2)

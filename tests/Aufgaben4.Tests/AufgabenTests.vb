@@ -98,6 +98,14 @@ Public Class AufgabenTests
                    fenster.adresselöschen.PerformClick()
                    Assert.Equal({"A", "C"}, Zeilen(fenster.DataGridView1).Select(Function(z) z.Split("|"c)(0)))
                    Assert.Equal("Anzahl Prio A : 2", fenster.ToolStripStatusLabel5.Text)
+
+                   ' the task named in the question goes, also when its row is not selected
+                   fenster.DataGridView1.CurrentCell = fenster.DataGridView1(0, 1)
+                   fenster.DataGridView1.ClearSelection()
+                   Antworte(DialogResult.Yes)
+                   fenster.adresselöschen.PerformClick()
+                   Assert.Equal("C wirklich löschen?", Meldungen.Last())
+                   Assert.Equal({"A"}, Zeilen(fenster.DataGridView1).Select(Function(z) z.Split("|"c)(0)))
                End Sub)
     End Sub
 
@@ -163,6 +171,24 @@ Public Class AufgabenTests
                    ziel = liste.PointToScreen(liste.GetCellDisplayRectangle(0, 2, False).Location + New Size(5, 40))
                    Ausloesen(liste, "OnDragDrop", New DragEventArgs(New DataObject(liste.Rows(0)), 0, ziel.X, ziel.Y, DragDropEffects.Move, DragDropEffects.Move))
                    Assert.Equal({"B", "C"}, Zeilen(liste).Select(Function(z) z.Split("|"c)(0)))
+
+                   ' text dragged in from another program is refused, by the list and by the tabs, and
+                   ' takes no task away
+                   Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "Notiz"), 0, ziel.X, ziel.Y, DragDropEffects.All, DragDropEffects.None)
+                   Ausloesen(liste, "OnDragOver", text)
+                   Ausloesen(liste, "OnDragDrop", text)
+                   Assert.Equal({"B", "C"}, Zeilen(liste).Select(Function(z) z.Split("|"c)(0)))
+                   Ausloesen(fenster.TabControl1, "OnDragEnter", text)
+                   Assert.Equal(DragDropEffects.None, text.Effect)
+
+                   ' with the new-row line or no row current, a drop on a tab moves nothing
+                   For Each aktuell In {liste(0, liste.NewRowIndex), Nothing}
+                       fenster.TabControl1.SelectedIndex = 0
+                       liste.CurrentCell = aktuell
+                       Ausloesen(fenster.TabControl1, "OnDragDrop", New DragEventArgs(New DataObject(liste.Rows(0)), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
+                       Assert.Equal({"B", "C"}, Zeilen(liste).Select(Function(z) z.Split("|"c)(0)))
+                       Assert.Equal({"A|15.12.2026|10:00|Erstellt|"}, Zeilen(fenster.DataGridView4))
+                   Next
                End Sub)
     End Sub
 
@@ -178,6 +204,12 @@ Public Class AufgabenTests
                    d.Button2.PerformClick()
                    Assert.Equal(CStr(Today), d.TextBox5.Text)
                    Assert.InRange(CDate(d.ComboBox1.Items(0)).TimeOfDay.TotalMinutes, Now.TimeOfDay.TotalMinutes - 1, Now.TimeOfDay.TotalMinutes)
+
+                   ' hovering the time box sets the spinners, also for an hour without a leading zero
+                   d.NumericUpDown2.Value = 12
+                   d.ComboBox1.Text = "9:30"
+                   Ausloesen(d.ComboBox1, "OnMouseHover", EventArgs.Empty)
+                   Assert.Equal(9D, d.NumericUpDown2.Value)
 
                    If Now.Second = 0 Then Threading.Thread.Sleep(1000)
                    Dim faellig = Now.AddMinutes(15)

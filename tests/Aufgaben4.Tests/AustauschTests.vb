@@ -12,23 +12,25 @@ Public Class AustauschTests
                    Dim fenster = Hauptfenster()
                    fenster.DataGridView1.Rows.Add("Brötchen", "15.12.2026", "10:00", "Erstellt", "")
                    fenster.DataGridView1.Rows.Add("Arzt", "16.12.2026", "9:30", "In Arbeit", "Termin")
+                   fenster.DataGridView1.Rows.Add("Post", "17.12.2026")
+                   fenster.DataGridView1.Rows.Add("Brief; Karte", "18.12.2026", "", "", "")
                    Antworte(datei, DialogResult.OK)
                    fenster.ExportToolStripMenuItem.PerformClick()
                End Sub)
-        Assert.Equal({"Aufgabe;Datum;Uhrzeit;Status;Detail", "Brötchen;15.12.2026;10:00;Erstellt;", "Arzt;16.12.2026;9:30;In Arbeit;Termin"}, File.ReadAllLines(datei))
+        Assert.Equal({"Aufgabe;Datum;Uhrzeit;Status;Detail", "Brötchen;15.12.2026;10:00;Erstellt;", "Arzt;16.12.2026;9:30;In Arbeit;Termin", "Post;17.12.2026;;;", """Brief; Karte"";18.12.2026;;;"}, File.ReadAllLines(datei))
     End Sub
 
     <Fact>
     Public Sub OutlookDateiWirdNachPrioAImportiert()
         Dim datei = Path.Combine(ordner, "outlook.csv")
-        File.WriteAllLines(datei, {"Betreff;Datum;Uhrzeit;Status;Notiz", "Arzt;16.12.2026;9:30;offen;Termin", "Post;17.12.2026;8:00;offen"})
+        File.WriteAllLines(datei, {"Betreff;Datum;Uhrzeit;Status;Notiz", "Arzt;16.12.2026;9:30;offen;Termin", "Post;17.12.2026;8:00;offen", "Bank;18.12.2026;11:00;offen;Konto;f6;f7;f8;f9;f10;f11"})
         Ui.Run(Sub()
                    LetzteListe("")
                    Dim fenster = Hauptfenster()
                    Antworte(datei)
                    fenster.OutlookToolStripMenuItem.PerformClick()
                    Assert.Equal({"Aufgabe", "Datum", "Uhrzeit", "Status", "Detail"}, fenster.DataGridView1.Columns.Cast(Of DataGridViewColumn).Take(5).Select(Function(c) c.HeaderText))
-                   Assert.Equal({"Betreff|Datum|Uhrzeit|Status|Notiz||||", "Arzt|16.12.2026|9:30|offen|Termin||||", "Post|17.12.2026|8:00|offen|||||"}, Zeilen(fenster.DataGridView1))
+                   Assert.Equal({"Betreff|Datum|Uhrzeit|Status|Notiz||||", "Arzt|16.12.2026|9:30|offen|Termin||||", "Post|17.12.2026|8:00|offen|||||", "Bank|18.12.2026|11:00|offen|Konto|f6|f7|f8|f9"}, Zeilen(fenster.DataGridView1))
                End Sub)
     End Sub
 

@@ -46,14 +46,26 @@ Public Class DruckTests
                    For i = 1 To 45
                        fenster.DataGridView1.Rows.Add("Aufgabe " & i, "15.12.2026", "10:00", "Erstellt", "")
                    Next
+                   For i = 1 To 40
+                       fenster.DataGridView3.Rows.Add("Steuer " & i, "20.12.2026", "12:00", "Erstellt", "")
+                   Next
                    Dim pdf As String = Nothing
                    Dim seiten = Drucken(fenster, pdf)
-                   Assert.Equal(2, seiten.Length)
+                   Assert.Equal(3, seiten.Length)
                    Assert.Contains("Aufgabe 1 ", seiten(0))
                    Assert.Contains("Aufgabe 45", seiten(1))
-                   ' both pages draw their tasks at the same size: the height of each page's last task word
+                   ' Prio B begins below the end of Prio A, and every task of both lists is printed
+                   Assert.True(seiten(1).IndexOf("Aufgabe 45") < seiten(1).IndexOf("Steuer 1 "))
+                   For i = 1 To 45
+                       Assert.Contains("Aufgabe " & i & " ", String.Concat(seiten))
+                   Next
+                   For i = 1 To 40
+                       Assert.Contains("Steuer " & i & " ", String.Concat(seiten))
+                   Next
+                   ' both pages draw their tasks at the same size: the height of each page's last task word,
+                   ' "Aufgabe" before its number
                    Dim boxen = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
-                   Dim höhen = Text.RegularExpressions.Regex.Split(boxen, "<page ").Skip(1).Select(Function(seite) Text.RegularExpressions.Regex.Matches(seite, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">Aufgabe<").Cast(Of Text.RegularExpressions.Match)().Last()).Select(Function(m) Double.Parse(m.Groups(2).Value, Globalization.CultureInfo.InvariantCulture) - Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
+                   Dim höhen = Text.RegularExpressions.Regex.Split(boxen, "<page ").Skip(1).Take(2).Select(Function(seite) Text.RegularExpressions.Regex.Matches(seite, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">Aufgabe</word>\s*<word[^>]*>\d+<").Cast(Of Text.RegularExpressions.Match)().Last()).Select(Function(m) Double.Parse(m.Groups(2).Value, Globalization.CultureInfo.InvariantCulture) - Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
                    Assert.Equal(höhen(0), höhen(1), 1)
                End Sub)
     End Sub

@@ -24,6 +24,10 @@ Public Class FormatTests
 
                    fenster.ToolStripComboBox1.SelectedItem = "DejaVu Sans Mono"
                    Assert.Equal("DejaVu Sans Mono", fenster.DataGridView1.DefaultCellStyle.Font.Name)
+                   ' a size box holding no number leaves the fonts as they are
+                   fenster.ToolStripComboBox2.Text = "groß"
+                   fenster.ToolStripComboBox1.SelectedItem = "DejaVu Serif"
+                   Assert.Equal("DejaVu Sans Mono", fenster.DataGridView1.DefaultCellStyle.Font.Name)
 
                    fenster.RibbonComboBox1.SelectedItem = fenster.RibbonComboBox1.DropDownItems.First(Function(i) i.Text = "DejaVu Sans")
                    ' the family from the font box, the size the size box shows (14 from the dialog), no style

@@ -25,11 +25,11 @@ Public Class HilfeTests
 
     <Fact>
     Public Sub NeuereVersionZeigtUpdate1()
-        UpdatePruefen("9.0.0.0", Sub(fenster)
+        UpdatePruefen("10.0.0.0", Sub(fenster)
                                      fenster.UpdatePrüfenToolStripMenuItem.PerformClick()
                                      Dim hinweis = Global.Aufgaben4.My.MyProject.Forms.Update1
                                      Assert.True(hinweis.Visible)
-                                     Assert.Contains("9.0.0.0", hinweis.Label1.Text)
+                                     Assert.Contains("10.0.0.0", hinweis.Label1.Text)
                                  End Sub)
     End Sub
 

@@ -57,20 +57,53 @@ Public Class ListenTests
                    Assert.Empty(Zeilen(fenster.DataGridView1))
                    Assert.Equal({"Steuer|20.12.2026|12:00|Erstellt|"}, Zeilen(fenster.DataGridView3))
                    Assert.Equal("Was", fenster.Column1.HeaderText)
+
+                   ' a semicolon or a line break in a task stays in its cell
+                   fenster.DataGridView3.Rows.Add("Brief; Karte", "22.12.2026", "11:00", "Erstellt", "Zeile 1" & vbCrLf & "Zeile 2")
+                   fenster.SpeichernToolStripMenuItem.PerformClick()
+                   fenster.NeuToolStripMenuItem.PerformClick()
+                   Antworte(datei)
+                   fenster.ÖffnenToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Steuer|20.12.2026|12:00|Erstellt|", "Brief; Karte|22.12.2026|11:00|Erstellt|Zeile 1" & vbCrLf & "Zeile 2"}, Zeilen(fenster.DataGridView3))
+                   Assert.Equal({"Keller|21.12.2026|14:00|Information|"}, Zeilen(fenster.DataGridView4))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbbrechenOderFehlerLassenListeUndRegistryStehen()
+        Ui.Run(Sub()
+                   LetzteListe(datei)
+                   Dim fenster = Hauptfenster()
+                   Fuellen(fenster)
+                   Dim letzte = Function() Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Dateiname", Nothing)
+                   For Each befehl In {fenster.SpeichernUnterToolStripMenuItem, fenster.SpeichernToolStripMenuItem, fenster.ÖffnenToolStripMenuItem}
+                       Antworte(DialogResult.Cancel)
+                       befehl.PerformClick()
+                   Next
+                   Assert.Equal(datei, letzte())
+                   Assert.False(File.Exists(datei))
+                   Assert.Equal(2, Zeilen(fenster.DataGridView1).Length)
+
+                   ' a list that cannot be written is reported and not kept as the last list
+                   fenster.ToolStripStatusLabel1.Text = Path.Combine(datei, "liste.txt")
+                   Antworte(DialogResult.OK)
+                   fenster.SpeichernToolStripMenuItem.PerformClick()
+                   Assert.Single(Meldungen)
+                   Assert.Equal(datei, letzte())
                End Sub)
     End Sub
 
     <Fact>
     Public Sub StartLädtDieListeAusDerRegistryOderBeginntLeer()
         File.WriteAllLines(datei, {"Privat", "Beruf", "Prio C", "Erledigt", "2", "1", "1", "2",
-                                   "Was;Wann;Uhrzeit;Status;Detail;", "Brötchen;15.12.2026;10:00;Erstellt;;",
+                                   "Was;Wann;Uhrzeit;Status;Detail;", """Brötchen; Milch"";15.12.2026;10:00;Erstellt;;",
                                    "Aufgabe;Datum;Uhrzeit;Status;Detail;",
                                    "Aufgabe;Datum;Uhrzeit;Status;Detail;",
                                    "Aufgabe;Datum;Uhrzeit;Status;Detail;", "Post;14.12.2026;8:00;Fertig;;"}, Encoding.GetEncoding(1252))
         LetzteListe(datei)
         Ui.Run(Sub()
                    Dim fenster = Hauptfenster()
-                   Assert.Equal({"Brötchen|15.12.2026|10:00|Erstellt|"}, Zeilen(fenster.DataGridView1))
+                   Assert.Equal({"Brötchen; Milch|15.12.2026|10:00|Erstellt|"}, Zeilen(fenster.DataGridView1))
                    Assert.Empty(Zeilen(fenster.DataGridView3))
                    Assert.Empty(Zeilen(fenster.DataGridView4))
                    Assert.Equal({"Post|14.12.2026|8:00|Fertig|"}, Zeilen(fenster.DataGridView5))

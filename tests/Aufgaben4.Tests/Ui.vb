@@ -44,7 +44,8 @@ Module Ui
 
     ''' <summary>
     ''' Answers the next boxes the program shows, in order: a DialogResult answers a message box
-    ''' (OK confirms a print dialog), a text fills a file dialog's name or an input box and confirms it.
+    ''' (OK confirms a print, file, font or colour dialog, Cancel cancels a file dialog), a text fills
+    ''' a file dialog's name or an input box and confirms it.
     ''' </summary>
     Sub Antworte(ByVal ParamArray antwort() As Object)
         For Each a In antwort
@@ -60,8 +61,8 @@ Module Ui
                                          Meldungen.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
                                          f.DialogResult = CType(Antworten.Dequeue(), DialogResult)
                                      ElseIf art = "DialogForm" AndAlso TypeOf naechste Is DialogResult Then
-                                         Antworten.Dequeue()
-                                         f.AcceptButton.PerformClick()
+                                         Dim knopf = If(CType(Antworten.Dequeue(), DialogResult) = DialogResult.Cancel, f.CancelButton, If(f.AcceptButton, Alle(f).OfType(Of Button).First(Function(k) k.Text = "OK")))
+                                         knopf.PerformClick()
                                      ElseIf art = "DialogForm" Then
                                          Alle(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(Antworten.Dequeue())
                                          f.AcceptButton.PerformClick()
