@@ -44,8 +44,8 @@ Partial Public Class Aufgaben4
             delta = DateDiff(DateInterval.Day, hts, j)
             ' The result is the current time minus the due time, in whole minutes. For example, if
             ' the entry is due at 10:15 and it is now 10:01, the result is -14, which triggers the
-            ' 15-minute reminder. A result of -29 triggers the 30-minute one. A time that is no
-            ' time leaves zeit empty, not at the row before's value.
+            ' 15-minute reminder. A result of -29 triggers the 30-minute one. A cell that holds no
+            ' time leaves zeit empty instead of at the value of the row before.
             zeit = Nothing
             zeit = DateDiff(DateInterval.Minute, k, jzt)
             If IsDate(j) = True Then
