@@ -284,18 +284,12 @@ Partial Public Class Aufgaben4
     ''' The cells of the next task line of a list file, a quoted cell (see Feld) taken whole. A line
     ''' that does not parse as quoted, as a list saved before may hold, is split at each ";".
     ''' </summary>
-    Private Function Felder(ByVal zeilen As FileIO.TextFieldParser) As String()
+    Private Shared Function Felder(ByVal zeilen As FileIO.TextFieldParser) As String()
         Try
             Return zeilen.ReadFields()
         Catch ex As FileIO.MalformedLineException
             Return Split(zeilen.ErrorLine, ";")
         End Try
-    End Function
-
-    ''' <summary>The reader of a list file's task lines, after its eight title and count lines.</summary>
-    Private Function Zeilenleser(ByVal datei As StreamReader) As FileIO.TextFieldParser
-        Zeilenleser = New FileIO.TextFieldParser(datei) With {.TrimWhiteSpace = False}
-        Zeilenleser.SetDelimiters(";")
     End Function
 
 
@@ -595,10 +589,9 @@ Partial Public Class Aufgaben4
                 Zeile_2 = objStreamReader.ReadLine
                 Zeile_3 = objStreamReader.ReadLine
                 Zeile_4 = objStreamReader.ReadLine
-                Dim zeilen As FileIO.TextFieldParser = Zeilenleser(objStreamReader)
+                Dim zeilen As New FileIO.TextFieldParser(objStreamReader) With {.TrimWhiteSpace = False, .Delimiters = {";"}}
 
                 Dim wert_Aa, wert_Ab, wert_Ac, wert_Ad As Integer
-                Dim zeile_Aa As String
                 Dim Werte_Aa() As String
 
 
@@ -614,7 +607,6 @@ Partial Public Class Aufgaben4
                     DataGridView1.Rows.Add(Werte_Aa)
                 Next wert_Aa
 
-                Dim zeile_Ab As String
                 Dim Werte_Ab() As String
 
 
@@ -625,7 +617,6 @@ Partial Public Class Aufgaben4
 
                 Next wert_Ab
 
-                Dim zeile_Ac As String
                 Dim Werte_Ac() As String
 
                 For wert_Ac = 1 To Zeile_3
@@ -635,7 +626,6 @@ Partial Public Class Aufgaben4
 
                 Next wert_Ac
 
-                Dim zeile_Ad As String
                 Dim Werte_Ad() As String
 
                 For wert_Ad = 1 To Zeile_4

@@ -244,10 +244,10 @@ Partial Public Class Aufgaben4
             zeile2 = sr.ReadLine
             zeile3 = sr.ReadLine
             zeile4 = sr.ReadLine
-            Dim zeilen As FileIO.TextFieldParser = Zeilenleser(sr)
+            Dim zeilen As New FileIO.TextFieldParser(sr) With {.TrimWhiteSpace = False, .Delimiters = {";"}}
 
 
-            Dim array(), neuezeile, neuezeile2, neuezeile3, neuezeile4 As String
+            Dim array() As String
             Dim i, x As Integer
             ' Each row line is split into its cells (see Felder) and each piece fills one cell, fitted
             ' to the grid's columns. For example, "A;B;;D" gives five cells, the third and the fifth
