@@ -122,145 +122,145 @@ Partial Public Class Aufgaben4
 
         Select Case tapindex
             Case 0
-                Dim spalteId As Object
-                Dim spatitel As Object
-                Dim spalteplace As Object
-                Dim spalteort As Object
-                Dim spalteinfo As Object
-                Dim spalteimage As Object
+                Dim spalteAufgabe As Object
+                Dim spalteDatum As Object
+                Dim spalteZeit As Object
+                Dim spalteStatus As Object
+                Dim spalteDetail As Object
+                Dim spalteBild As Object
 
-                ' Columns 0 to 4 are ID, title, time, status and info. Column 9 holds the image
+                ' Columns 0 to 4 are task, date, time, status and detail. Column 9 holds the image
                 ' file path.
-                spalteId = DataGridView1.CurrentRow.Cells(0).Value
-                spatitel = DataGridView1.CurrentRow.Cells(1).Value
-                spalteplace = DataGridView1.CurrentRow.Cells(2).Value
-                spalteort = DataGridView1.CurrentRow.Cells(3).Value
-                spalteinfo = DataGridView1.CurrentRow.Cells(4).Value
-                spalteimage = DataGridView1.CurrentRow.Cells(9).Value
+                spalteAufgabe = DataGridView1.CurrentRow.Cells(0).Value
+                spalteDatum = DataGridView1.CurrentRow.Cells(1).Value
+                spalteZeit = DataGridView1.CurrentRow.Cells(2).Value
+                spalteStatus = DataGridView1.CurrentRow.Cells(3).Value
+                spalteDetail = DataGridView1.CurrentRow.Cells(4).Value
+                spalteBild = DataGridView1.CurrentRow.Cells(9).Value
                 ' A column's value is copied only while the column is visible. For a hidden
                 ' column, the detail field is left as it was.
                 If DataGridView1.Columns(0).Visible = True Then
-                    Detail.TextBox1.Text = spalteId
+                    Detail.TextBox1.Text = spalteAufgabe
                 End If
                 If DataGridView1.Columns(1).Visible = True Then
-                    Detail.TextBox5.Text = spatitel
+                    Detail.TextBox5.Text = spalteDatum
                 End If
                 If DataGridView1.Columns(2).Visible = True Then
-                    Detail.ComboBox1.Text = spalteplace
+                    Detail.ComboBox1.Text = spalteZeit
                 End If
                 If DataGridView1.Columns(3).Visible = True Then
-                    Detail.ComboBox3.Text = spalteort
+                    Detail.ComboBox3.Text = spalteStatus
                 End If
                 If DataGridView1.Columns(4).Visible = True Then
-                    Detail.TextBox4.Text = spalteinfo
+                    Detail.TextBox4.Text = spalteDetail
                 End If
 
                 ' The image path is copied whether or not column 9 is visible.
-                Detail.TextBox9.Text = spalteimage
+                Detail.TextBox9.Text = spalteBild
                 ' An empty cell gives an empty path, and a file that does not exist also makes
                 ' FromFile fail. The error is skipped, so the old picture stays and the tooltip
                 ' below is still set.
-                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
-                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteBild))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteBild))
             Case 1
-                Dim spalteId As Object
-                Dim spatitel As Object
-                Dim spalteplace As Object
-                Dim spalteort As Object
-                Dim spalteinfo As Object
-                Dim spalteimage As Object
+                Dim spalteAufgabe As Object
+                Dim spalteDatum As Object
+                Dim spalteZeit As Object
+                Dim spalteStatus As Object
+                Dim spalteDetail As Object
+                Dim spalteBild As Object
 
-                spalteId = DataGridView3.CurrentRow.Cells(0).Value
-                spatitel = DataGridView3.CurrentRow.Cells(1).Value
-                spalteplace = DataGridView3.CurrentRow.Cells(2).Value
-                spalteort = DataGridView3.CurrentRow.Cells(3).Value
-                spalteinfo = DataGridView3.CurrentRow.Cells(4).Value
-                spalteimage = DataGridView3.CurrentRow.Cells(9).Value
+                spalteAufgabe = DataGridView3.CurrentRow.Cells(0).Value
+                spalteDatum = DataGridView3.CurrentRow.Cells(1).Value
+                spalteZeit = DataGridView3.CurrentRow.Cells(2).Value
+                spalteStatus = DataGridView3.CurrentRow.Cells(3).Value
+                spalteDetail = DataGridView3.CurrentRow.Cells(4).Value
+                spalteBild = DataGridView3.CurrentRow.Cells(9).Value
                 If DataGridView3.Columns(0).Visible = True Then
-                    Detail.TextBox1.Text = spalteId
+                    Detail.TextBox1.Text = spalteAufgabe
                 End If
                 If DataGridView3.Columns(1).Visible = True Then
-                    Detail.TextBox5.Text = spatitel
+                    Detail.TextBox5.Text = spalteDatum
                 End If
                 If DataGridView3.Columns(2).Visible = True Then
-                    Detail.ComboBox1.Text = spalteplace
+                    Detail.ComboBox1.Text = spalteZeit
                 End If
                 If DataGridView3.Columns(3).Visible = True Then
-                    Detail.ComboBox3.Text = spalteort
+                    Detail.ComboBox3.Text = spalteStatus
                 End If
                 If DataGridView3.Columns(4).Visible = True Then
-                    Detail.TextBox4.Text = spalteinfo
+                    Detail.TextBox4.Text = spalteDetail
                 End If
 
-                Detail.TextBox9.Text = spalteimage
-                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
-                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+                Detail.TextBox9.Text = spalteBild
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteBild))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteBild))
             Case 2
-                Dim spalteId As Object
-                Dim spatitel As Object
-                Dim spalteplace As Object
-                Dim spalteort As Object
-                Dim spalteinfo As Object
-                Dim spalteimage As Object
+                Dim spalteAufgabe As Object
+                Dim spalteDatum As Object
+                Dim spalteZeit As Object
+                Dim spalteStatus As Object
+                Dim spalteDetail As Object
+                Dim spalteBild As Object
 
-                spalteId = DataGridView4.CurrentRow.Cells(0).Value
-                spatitel = DataGridView4.CurrentRow.Cells(1).Value
-                spalteplace = DataGridView4.CurrentRow.Cells(2).Value
-                spalteort = DataGridView4.CurrentRow.Cells(3).Value
-                spalteinfo = DataGridView4.CurrentRow.Cells(4).Value
-                spalteimage = DataGridView4.CurrentRow.Cells(9).Value
+                spalteAufgabe = DataGridView4.CurrentRow.Cells(0).Value
+                spalteDatum = DataGridView4.CurrentRow.Cells(1).Value
+                spalteZeit = DataGridView4.CurrentRow.Cells(2).Value
+                spalteStatus = DataGridView4.CurrentRow.Cells(3).Value
+                spalteDetail = DataGridView4.CurrentRow.Cells(4).Value
+                spalteBild = DataGridView4.CurrentRow.Cells(9).Value
                 If DataGridView4.Columns(0).Visible = True Then
-                    Detail.TextBox1.Text = spalteId
+                    Detail.TextBox1.Text = spalteAufgabe
                 End If
                 If DataGridView4.Columns(1).Visible = True Then
-                    Detail.TextBox5.Text = spatitel
+                    Detail.TextBox5.Text = spalteDatum
                 End If
                 If DataGridView4.Columns(2).Visible = True Then
-                    Detail.ComboBox1.Text = spalteplace
+                    Detail.ComboBox1.Text = spalteZeit
                 End If
                 If DataGridView4.Columns(3).Visible = True Then
-                    Detail.ComboBox3.Text = spalteort
+                    Detail.ComboBox3.Text = spalteStatus
                 End If
                 If DataGridView4.Columns(4).Visible = True Then
-                    Detail.TextBox4.Text = spalteinfo
+                    Detail.TextBox4.Text = spalteDetail
                 End If
 
-                Detail.TextBox9.Text = spalteimage
-                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
-                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+                Detail.TextBox9.Text = spalteBild
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteBild))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteBild))
             Case 3
-                Dim spalteId As Object
-                Dim spatitel As Object
-                Dim spalteplace As Object
-                Dim spalteort As Object
-                Dim spalteinfo As Object
-                Dim spalteimage As Object
+                Dim spalteAufgabe As Object
+                Dim spalteDatum As Object
+                Dim spalteZeit As Object
+                Dim spalteStatus As Object
+                Dim spalteDetail As Object
+                Dim spalteBild As Object
 
-                spalteId = DataGridView5.CurrentRow.Cells(0).Value
-                spatitel = DataGridView5.CurrentRow.Cells(1).Value
-                spalteplace = DataGridView5.CurrentRow.Cells(2).Value
-                spalteort = DataGridView5.CurrentRow.Cells(3).Value
-                spalteinfo = DataGridView5.CurrentRow.Cells(4).Value
-                spalteimage = DataGridView5.CurrentRow.Cells(9).Value
+                spalteAufgabe = DataGridView5.CurrentRow.Cells(0).Value
+                spalteDatum = DataGridView5.CurrentRow.Cells(1).Value
+                spalteZeit = DataGridView5.CurrentRow.Cells(2).Value
+                spalteStatus = DataGridView5.CurrentRow.Cells(3).Value
+                spalteDetail = DataGridView5.CurrentRow.Cells(4).Value
+                spalteBild = DataGridView5.CurrentRow.Cells(9).Value
                 If DataGridView5.Columns(0).Visible = True Then
-                    Detail.TextBox1.Text = spalteId
+                    Detail.TextBox1.Text = spalteAufgabe
                 End If
                 If DataGridView5.Columns(1).Visible = True Then
-                    Detail.TextBox5.Text = spatitel
+                    Detail.TextBox5.Text = spalteDatum
                 End If
                 If DataGridView5.Columns(2).Visible = True Then
-                    Detail.ComboBox1.Text = spalteplace
+                    Detail.ComboBox1.Text = spalteZeit
                 End If
                 If DataGridView5.Columns(3).Visible = True Then
-                    Detail.ComboBox3.Text = spalteort
+                    Detail.ComboBox3.Text = spalteStatus
                 End If
                 If DataGridView5.Columns(4).Visible = True Then
-                    Detail.TextBox4.Text = spalteinfo
+                    Detail.TextBox4.Text = spalteDetail
                 End If
 
-                Detail.TextBox9.Text = spalteimage
-                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteimage))
-                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteimage))
+                Detail.TextBox9.Text = spalteBild
+                Detail.PictureBox1.Image = Image.FromFile(CStr(spalteBild))
+                Detail.ToolTip1.SetToolTip(Detail.PictureBox1, CStr(spalteBild))
         End Select
         ' The fonts always come from DataGridView1, whichever tab is being edited.
         Detail.TextBox1.Font = DataGridView1.DefaultCellStyle.Font
@@ -289,9 +289,9 @@ Partial Public Class Aufgaben4
 
                 Select Case langu
                     Case "englisch"
-                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete")
                     Case Else
-                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                        umfrage = MsgBox(daten & " wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Löschen")
                 End Select
                 ' Only a Yes answer removes the row. No leaves the grid unchanged.
                 If umfrage = vbYes Then
@@ -303,9 +303,9 @@ Partial Public Class Aufgaben4
                 c = DataGridView3.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
-                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete")
                     Case Else
-                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                        umfrage = MsgBox(daten & " wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Löschen")
                 End Select
                 If umfrage = vbYes Then
                     DataGridView3.Rows.RemoveAt(c)
@@ -316,9 +316,9 @@ Partial Public Class Aufgaben4
                 c = DataGridView4.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
-                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete")
                     Case Else
-                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                        umfrage = MsgBox(daten & " wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Löschen")
                 End Select
                 If umfrage = vbYes Then
                     DataGridView4.Rows.RemoveAt(c)
@@ -329,9 +329,9 @@ Partial Public Class Aufgaben4
                 c = DataGridView5.CurrentRow.Index
                 Select Case langu
                     Case "englisch"
-                        umfrage = MsgBox("Are you sure you want to delete: " & daten, CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Delete")
+                        umfrage = MsgBox("Are you sure you want to delete: " & daten, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete")
                     Case Else
-                        umfrage = MsgBox(daten & " wirklich löschen?", CType((MsgBoxStyle.Question + MsgBoxStyle.YesNo), MsgBoxStyle), "Löschen")
+                        umfrage = MsgBox(daten & " wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Löschen")
                 End Select
                 If umfrage = vbYes Then
                     DataGridView5.Rows.RemoveAt(c)

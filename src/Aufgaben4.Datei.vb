@@ -45,9 +45,8 @@ Partial Public Class Aufgaben4
 
         ToolStripStatusLabel1.Text = SaveFileDialog1.FileName
 
-        Dim d = SaveFileDialog1.FileName
         ' The last file name and the language are kept under HKEY_CURRENT_USER for this user only.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Dateiname", d)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Dateiname", SaveFileDialog1.FileName)
 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Sprache", langu)
 
@@ -60,7 +59,7 @@ Partial Public Class Aufgaben4
 
         Try
             Dim i, z, o, p As Integer
-            Dim test, test1, test2, test3
+            Dim prioatext, priobtext, priocText, erledigttext
 
             ' Written in code page 1252, the code page the loaders read with, so umlauts survive
             ' a round trip.
@@ -69,19 +68,19 @@ Partial Public Class Aufgaben4
             ' Each tab is selected in turn to read its title. prioa is selected last so that
             ' priority A is shown after saving.
             TabControl1.SelectedTab = prioa
-            test = TabControl1.SelectedTab.Text
+            prioatext = TabControl1.SelectedTab.Text
             TabControl1.SelectedTab = priob
-            test1 = TabControl1.SelectedTab.Text
+            priobtext = TabControl1.SelectedTab.Text
             TabControl1.SelectedTab = prioc
-            test2 = TabControl1.SelectedTab.Text
+            priocText = TabControl1.SelectedTab.Text
             TabControl1.SelectedTab = Erledigt
-            test3 = TabControl1.SelectedTab.Text
+            erledigttext = TabControl1.SelectedTab.Text
             TabControl1.SelectedTab = prioa
 
-            _StreamWriter.Write(test & vbCrLf)
-            _StreamWriter.Write(test1 & vbCrLf)
-            _StreamWriter.Write(test2 & vbCrLf)
-            _StreamWriter.Write(test3 & vbCrLf)
+            _StreamWriter.Write(prioatext & vbCrLf)
+            _StreamWriter.Write(priobtext & vbCrLf)
+            _StreamWriter.Write(priocText & vbCrLf)
+            _StreamWriter.Write(erledigttext & vbCrLf)
 
 
 
@@ -197,40 +196,15 @@ Partial Public Class Aufgaben4
             ' This value is overwritten below by the RibbonComboBox1 choice, so the ribbon's font
             ' is the one that is saved.
             My.Settings.schrift = ToolStripComboBox1.SelectedItem
-            Dim colour As Color
-
-            colour = DataGridView1.DefaultCellStyle.ForeColor
-
-            Dim num As Integer
             ' Colours are kept as one ARGB integer and restored with Color.FromArgb. For example,
             ' Color.Black gives -16777216 (&HFF000000).
-            num = colour.ToArgb
-            My.Settings.farbe = num
+            My.Settings.farbe = DataGridView1.DefaultCellStyle.ForeColor.ToArgb
 
             'Hintergrundfarben sichern
-            Dim background0 As Color = DataGridView1.ColumnHeadersDefaultCellStyle.BackColor()
-
-            Dim n0 As Integer
-            n0 = background0.ToArgb
-            My.Settings.hintergrunda = n0
-
-            Dim background1 As Color = DataGridView3.ColumnHeadersDefaultCellStyle.BackColor()
-
-            Dim n1 As Integer
-            n1 = background1.ToArgb
-            My.Settings.hintergrundb = n1
-
-            Dim background2 As Color = DataGridView4.ColumnHeadersDefaultCellStyle.BackColor()
-
-            Dim n2 As Integer
-            n2 = background2.ToArgb
-            My.Settings.hintergrundc = n2
-
-            Dim background3 As Color = DataGridView5.ColumnHeadersDefaultCellStyle.BackColor()
-
-            Dim n3 As Integer
-            n3 = background3.ToArgb
-            My.Settings.hintergrundd = n3
+            My.Settings.hintergrunda = DataGridView1.ColumnHeadersDefaultCellStyle.BackColor.ToArgb
+            My.Settings.hintergrundb = DataGridView3.ColumnHeadersDefaultCellStyle.BackColor.ToArgb
+            My.Settings.hintergrundc = DataGridView4.ColumnHeadersDefaultCellStyle.BackColor.ToArgb
+            My.Settings.hintergrundd = DataGridView5.ColumnHeadersDefaultCellStyle.BackColor.ToArgb
 
             If RibbonButton15.Checked = True Then
                 My.Settings.erinnerung = "ein"
@@ -245,10 +219,7 @@ Partial Public Class Aufgaben4
                 My.Settings.ton = "ein"
             End If
 
-            Dim X As New RibbonLabel
-            X.Text = RibbonComboBox1.SelectedItem.Text
-
-            My.Settings.schrift = X.Text
+            My.Settings.schrift = RibbonComboBox1.SelectedItem.Text
             ' The settings are saved inside the Try block. They persist only when the whole list
             ' was written without an exception.
             My.Settings.Save()
@@ -550,45 +521,39 @@ Partial Public Class Aufgaben4
                 objStreamReader = New StreamReader(openFileDialog1.FileName, enc)
 
 
-                Dim Zeile_1 As String
-                Dim Zeile_2 As String
-                Dim Zeile_3 As String
-                Dim Zeile_4 As String
-                Dim Zeile_5 As String
-                Dim Zeile_6 As String
-                Dim Zeile_7 As String
-                Dim Zeile_8 As String
+                Dim anzahl1 As String
+                Dim anzahl2 As String
+                Dim anzahl3 As String
+                Dim anzahl4 As String
+                Dim prioatext As String
+                Dim priobtext As String
+                Dim priocText As String
+                Dim erledigttext As String
 
 
-                Dim Datei As String
-                Dim pfad As String
-
-                Datei = openFileDialog1.FileName
-                pfad = Path.GetFullPath(openFileDialog1.FileName)
-                ToolStripStatusLabel1.Text = pfad
+                ToolStripStatusLabel1.Text = Path.GetFullPath(openFileDialog1.FileName)
 
                 ' The first four lines of the file are the tab titles and the next four are the
-                ' row counts. The names Zeile_5 to Zeile_8 hold the titles, and Zeile_1 to Zeile_4
-                ' hold the counts.
-                Zeile_5 = objStreamReader.ReadLine
-                Zeile_6 = objStreamReader.ReadLine
-                Zeile_7 = objStreamReader.ReadLine
-                Zeile_8 = objStreamReader.ReadLine
+                ' row counts.
+                prioatext = objStreamReader.ReadLine
+                priobtext = objStreamReader.ReadLine
+                priocText = objStreamReader.ReadLine
+                erledigttext = objStreamReader.ReadLine
 
                 ' Tabs are titled in reverse order so that prioa is the one left selected.
                 TabControl1.SelectedTab = Erledigt
-                TabControl1.SelectedTab.Text = Zeile_8
+                TabControl1.SelectedTab.Text = erledigttext
                 TabControl1.SelectedTab = prioc
-                TabControl1.SelectedTab.Text = Zeile_7
+                TabControl1.SelectedTab.Text = priocText
                 TabControl1.SelectedTab = priob
-                TabControl1.SelectedTab.Text = Zeile_6
+                TabControl1.SelectedTab.Text = priobtext
                 TabControl1.SelectedTab = prioa
-                TabControl1.SelectedTab.Text = Zeile_5
+                TabControl1.SelectedTab.Text = prioatext
 
-                Zeile_1 = objStreamReader.ReadLine
-                Zeile_2 = objStreamReader.ReadLine
-                Zeile_3 = objStreamReader.ReadLine
-                Zeile_4 = objStreamReader.ReadLine
+                anzahl1 = objStreamReader.ReadLine
+                anzahl2 = objStreamReader.ReadLine
+                anzahl3 = objStreamReader.ReadLine
+                anzahl4 = objStreamReader.ReadLine
                 Dim zeilen As New FileIO.TextFieldParser(objStreamReader) With {.TrimWhiteSpace = False, .Delimiters = {";"}}
 
                 Dim wert_Aa, wert_Ab, wert_Ac, wert_Ad As Integer
@@ -598,7 +563,7 @@ Partial Public Class Aufgaben4
                 ' The section for a grid is exactly as many lines as the count read above, so the
                 ' reader stays aligned for the next grid. Under Option Strict Off the count line
                 ' is converted from text to a number for the loop bound.
-                For wert_Aa = 1 To Zeile_1
+                For wert_Aa = 1 To anzahl1
                     Werte_Aa = Felder(zeilen)
                     ' Every saved line ends with ";", so there is one item more than the cells
                     ' written. For example, "a;b;c;d;e;" gives six items, and the last one is "".
@@ -610,7 +575,7 @@ Partial Public Class Aufgaben4
                 Dim Werte_Ab() As String
 
 
-                For wert_Ab = 1 To Zeile_2
+                For wert_Ab = 1 To anzahl2
                     Werte_Ab = Felder(zeilen)
                     ReDim Preserve Werte_Ab(DataGridView3.Columns.Count - 1)
                     DataGridView3.Rows.Add(Werte_Ab)
@@ -619,7 +584,7 @@ Partial Public Class Aufgaben4
 
                 Dim Werte_Ac() As String
 
-                For wert_Ac = 1 To Zeile_3
+                For wert_Ac = 1 To anzahl3
                     Werte_Ac = Felder(zeilen)
                     ReDim Preserve Werte_Ac(DataGridView4.Columns.Count - 1)
                     DataGridView4.Rows.Add(Werte_Ac)
@@ -628,7 +593,7 @@ Partial Public Class Aufgaben4
 
                 Dim Werte_Ad() As String
 
-                For wert_Ad = 1 To Zeile_4
+                For wert_Ad = 1 To anzahl4
                     Werte_Ad = Felder(zeilen)
                     ReDim Preserve Werte_Ad(DataGridView5.Columns.Count - 1)
                     DataGridView5.Rows.Add(Werte_Ad)

@@ -11,18 +11,16 @@ Partial Public Class Aufgaben4
         DataGridView3.DefaultCellStyle.Font = FontDialog1.Font
         DataGridView4.DefaultCellStyle.Font = FontDialog1.Font
         On Error Resume Next
-        Dim tt1 As Font = FontDialog1.Font
-        ToolStripComboBox1.Text = tt1.Name
-        Dim tt2 As Font = FontDialog1.Font
-        ToolStripComboBox2.Text = tt2.Size
+        ToolStripComboBox1.Text = FontDialog1.Font.Name
+        ToolStripComboBox2.Text = FontDialog1.Font.Size
         Dim Item1 As New RibbonLabel
-        Item1.Text = tt1.Name
+        Item1.Text = FontDialog1.Font.Name
         ' Item1 is a new label, not an entry taken from the list.
         ' RibbonComboBox1.SelectedItem.Text is what the print code reads as its font family, so
         ' printing follows the font chosen here.
         RibbonComboBox1.SelectedItem = Item1
         Dim Item2 As New RibbonLabel
-        Item2.Text = tt2.Size
+        Item2.Text = FontDialog1.Font.Size
         RibbonComboBox2.SelectedItem = Item2
     End Sub
 
@@ -146,20 +144,14 @@ Partial Public Class Aufgaben4
         DataGridView5.Columns(4).Width = 170
 
         On Error Resume Next
-        Dim ff As String
-        Dim gg As Integer
-        Dim tt As Font
-
-        ff = "Arial"
-        gg = 12
-
-        tt = New Font(ff, gg, System.Drawing.FontStyle.Regular)
+        Dim fontfamily As String = "Arial"
+        Dim groesse As Integer = 12
 
         ' Each grid gets its own 12-point Arial instance rather than one shared Font object.
-        DataGridView1.DefaultCellStyle.Font = New Font(ff, gg, System.Drawing.FontStyle.Regular)
-        DataGridView3.DefaultCellStyle.Font = New Font(ff, gg, System.Drawing.FontStyle.Regular)
-        DataGridView4.DefaultCellStyle.Font = New Font(ff, gg, System.Drawing.FontStyle.Regular)
-        DataGridView5.DefaultCellStyle.Font = New Font(ff, gg, System.Drawing.FontStyle.Regular)
+        DataGridView1.DefaultCellStyle.Font = New Font(fontfamily, groesse, System.Drawing.FontStyle.Regular)
+        DataGridView3.DefaultCellStyle.Font = New Font(fontfamily, groesse, System.Drawing.FontStyle.Regular)
+        DataGridView4.DefaultCellStyle.Font = New Font(fontfamily, groesse, System.Drawing.FontStyle.Regular)
+        DataGridView5.DefaultCellStyle.Font = New Font(fontfamily, groesse, System.Drawing.FontStyle.Regular)
 
         ToolStripComboBox1.Text = "Arial"
         ToolStripComboBox2.Text = "12"
@@ -282,27 +274,6 @@ Partial Public Class Aufgaben4
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error Resume Next
-        Dim leftmargin As Integer = 25
-        Dim topmargin As Integer = 25
-        Dim pagebottom As Integer
-
-        Dim ff As String
-        Dim headerfont, cellFont As Font
-
-        Dim MorePages As Boolean
-
-        pagebottom = 775
-
-        ' If no ribbon item is selected, this line and the font lines after it fail and are
-        ' skipped under On Error Resume Next.
-        ff = RibbonComboBox1.SelectedItem.Text
-        headerfont = New Font(ff, 12, System.Drawing.FontStyle.Bold)
-        cellFont = New Font(ff, 12, System.Drawing.FontStyle.Regular)
-
-        Static sLPrintVariableCounter As Integer = 0
-
-        MorePages = False
-
         ' On paper Mono places strings in points whatever the page unit, so a printed page is
         ' drawn in points scaled to hundredths of an inch, where lines and strings meet on both
         ' platforms; reset first, as Mono hands every page the same Graphics. alles draws the four
@@ -324,15 +295,15 @@ Partial Public Class Aufgaben4
         Dim leftmargin As Integer = 25
         Dim topmargin As Integer = 25
         Dim pagebottom As Integer
-        Dim ff As String
+        Dim schriftname As String
         Dim headerfont, cellFont As Font
-        Dim cw() As Integer
+        Dim spaltenbreite() As Integer
         Dim MorePages As Boolean
-        Dim IDr As Integer
+        Dim spalte As Integer
         pagebottom = 775
-        ff = RibbonComboBox1.SelectedItem.Text
-        headerfont = New Font(ff, 12, System.Drawing.FontStyle.Bold)
-        cellFont = New Font(ff, 12, System.Drawing.FontStyle.Regular)
+        schriftname = RibbonComboBox1.SelectedItem.Text
+        headerfont = New Font(schriftname, 12, System.Drawing.FontStyle.Bold)
+        cellFont = New Font(schriftname, 12, System.Drawing.FontStyle.Regular)
         ' RowToPrint is Static, so it keeps its value between PrintPage calls; it carries the row
         ' position from one page to the next and is set back to 0 only when a grid has been
         ' printed to its end.
@@ -343,12 +314,12 @@ Partial Public Class Aufgaben4
         Static Liste As Integer = 0
         MorePages = False
 
-        ' cw is sized from DataGridView1's column count and is reused for the other three grids,
-        ' so each grid is read only up to that many column widths.
-        ReDim cw(DataGridView1.Columns.Count - 1)
+        ' spaltenbreite is sized from DataGridView1's column count and is reused for the other three
+        ' grids, so each grid is read only up to that many column widths.
+        ReDim spaltenbreite(DataGridView1.Columns.Count - 1)
 
-        For i = 0 To cw.Length - 1
-            cw(i) = DataGridView1.Columns(i).Width()
+        For i = 0 To spaltenbreite.Length - 1
+            spaltenbreite(i) = DataGridView1.Columns(i).Width()
         Next
         ' The loop stops one short of Rows.Count, leaving out the last row, which in a grid that
         ' allows adding is the empty new row.
@@ -357,27 +328,27 @@ Partial Public Class Aufgaben4
             ' The header is drawn only when RowToPrint is 0, so a grid that continues onto a new
             ' page gets no repeated header.
             If RowToPrint = 0 Then
-                For IDr = 0 To DataGridView1.Columns.Count - 1
-                    If DataGridView1.Columns(IDr).Visible = True Then
-                        Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView1.ColumnHeadersHeight)
+                For spalte = 0 To DataGridView1.Columns.Count - 1
+                    If DataGridView1.Columns(spalte).Visible = True Then
+                        Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView1.ColumnHeadersHeight)
                         e.Graphics.DrawRectangle(Pens.Black, cr)
-                        e.Graphics.DrawString(DataGridView1.Columns(IDr).HeaderText, headerfont, Brushes.Black, cr, sf)
-                        leftmargin = leftmargin + cw(IDr)
+                        e.Graphics.DrawString(DataGridView1.Columns(spalte).HeaderText, headerfont, Brushes.Black, cr, sf)
+                        leftmargin = leftmargin + spaltenbreite(spalte)
                     End If
                 Next
                 leftmargin = 25
                 topmargin = topmargin + DataGridView1.ColumnHeadersHeight()
             End If
 
-            For IDr = 0 To DataGridView1.Columns.Count - 1
-                If DataGridView1.Columns(IDr).Visible = True Then
-                    Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView1.Rows(RowToPrint).Height)
+            For spalte = 0 To DataGridView1.Columns.Count - 1
+                If DataGridView1.Columns(spalte).Visible = True Then
+                    Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView1.Rows(RowToPrint).Height)
                     e.Graphics.DrawRectangle(Pens.Black, cr)
                     ' If a cell's Value is Nothing, ToString fails and On Error Resume Next skips
                     ' only the text, so the cell prints as an empty box and the columns stay
                     ' aligned.
-                    e.Graphics.DrawString(DataGridView1.Rows(RowToPrint).Cells(IDr).Value.ToString(), cellFont, Brushes.Black, cr, sf)
-                    leftmargin = leftmargin + cw(IDr)
+                    e.Graphics.DrawString(DataGridView1.Rows(RowToPrint).Cells(spalte).Value.ToString(), cellFont, Brushes.Black, cr, sf)
+                    leftmargin = leftmargin + spaltenbreite(spalte)
                 End If
             Next
             leftmargin = 25
@@ -401,30 +372,30 @@ Partial Public Class Aufgaben4
 
         ' topmargin is not reset between grids, so the next grid continues below the previous one
         ' on the same page.
-        For i = 0 To cw.Length - 1
-            cw(i) = DataGridView3.Columns(i).Width()
+        For i = 0 To spaltenbreite.Length - 1
+            spaltenbreite(i) = DataGridView3.Columns(i).Width()
         Next
         While Liste = 1 AndAlso RowToPrint < DataGridView3.Rows.Count - 1
 
             If RowToPrint = 0 Then
-                For IDr = 0 To DataGridView3.Columns.Count - 1
-                    If DataGridView3.Columns(IDr).Visible = True Then
-                        Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView3.ColumnHeadersHeight)
+                For spalte = 0 To DataGridView3.Columns.Count - 1
+                    If DataGridView3.Columns(spalte).Visible = True Then
+                        Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView3.ColumnHeadersHeight)
                         e.Graphics.DrawRectangle(Pens.Black, cr)
-                        e.Graphics.DrawString(DataGridView3.Columns(IDr).HeaderText, headerfont, Brushes.Black, cr, sf)
-                        leftmargin = leftmargin + cw(IDr)
+                        e.Graphics.DrawString(DataGridView3.Columns(spalte).HeaderText, headerfont, Brushes.Black, cr, sf)
+                        leftmargin = leftmargin + spaltenbreite(spalte)
                     End If
                 Next
                 leftmargin = 25
                 topmargin = topmargin + DataGridView3.ColumnHeadersHeight()
             End If
 
-            For IDr = 0 To DataGridView3.Columns.Count - 1
-                If DataGridView3.Columns(IDr).Visible = True Then
-                    Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView3.Rows(RowToPrint).Height)
+            For spalte = 0 To DataGridView3.Columns.Count - 1
+                If DataGridView3.Columns(spalte).Visible = True Then
+                    Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView3.Rows(RowToPrint).Height)
                     e.Graphics.DrawRectangle(Pens.Black, cr)
-                    e.Graphics.DrawString(DataGridView3.Rows(RowToPrint).Cells(IDr).Value.ToString(), cellFont, Brushes.Black, cr, sf)
-                    leftmargin = leftmargin + cw(IDr)
+                    e.Graphics.DrawString(DataGridView3.Rows(RowToPrint).Cells(spalte).Value.ToString(), cellFont, Brushes.Black, cr, sf)
+                    leftmargin = leftmargin + spaltenbreite(spalte)
                 End If
             Next
             leftmargin = 25
@@ -442,30 +413,30 @@ Partial Public Class Aufgaben4
             Liste = 2
         End If
 
-        For i = 0 To cw.Length - 1
-            cw(i) = DataGridView4.Columns(i).Width()
+        For i = 0 To spaltenbreite.Length - 1
+            spaltenbreite(i) = DataGridView4.Columns(i).Width()
         Next
         While Liste = 2 AndAlso RowToPrint < DataGridView4.Rows.Count - 1
 
             If RowToPrint = 0 Then
-                For IDr = 0 To DataGridView4.Columns.Count - 1
-                    If DataGridView4.Columns(IDr).Visible = True Then
-                        Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView4.ColumnHeadersHeight)
+                For spalte = 0 To DataGridView4.Columns.Count - 1
+                    If DataGridView4.Columns(spalte).Visible = True Then
+                        Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView4.ColumnHeadersHeight)
                         e.Graphics.DrawRectangle(Pens.Black, cr)
-                        e.Graphics.DrawString(DataGridView4.Columns(IDr).HeaderText, headerfont, Brushes.Black, cr, sf)
-                        leftmargin = leftmargin + cw(IDr)
+                        e.Graphics.DrawString(DataGridView4.Columns(spalte).HeaderText, headerfont, Brushes.Black, cr, sf)
+                        leftmargin = leftmargin + spaltenbreite(spalte)
                     End If
                 Next
                 leftmargin = 25
                 topmargin = topmargin + DataGridView4.ColumnHeadersHeight()
             End If
 
-            For IDr = 0 To DataGridView4.Columns.Count - 1
-                If DataGridView4.Columns(IDr).Visible = True Then
-                    Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView4.Rows(RowToPrint).Height)
+            For spalte = 0 To DataGridView4.Columns.Count - 1
+                If DataGridView4.Columns(spalte).Visible = True Then
+                    Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView4.Rows(RowToPrint).Height)
                     e.Graphics.DrawRectangle(Pens.Black, cr)
-                    e.Graphics.DrawString(DataGridView4.Rows(RowToPrint).Cells(IDr).Value.ToString(), cellFont, Brushes.Black, cr, sf)
-                    leftmargin = leftmargin + cw(IDr)
+                    e.Graphics.DrawString(DataGridView4.Rows(RowToPrint).Cells(spalte).Value.ToString(), cellFont, Brushes.Black, cr, sf)
+                    leftmargin = leftmargin + spaltenbreite(spalte)
                 End If
             Next
             leftmargin = 25
@@ -485,30 +456,30 @@ Partial Public Class Aufgaben4
             Liste = 3
         End If
 
-        For i = 0 To cw.Length - 1
-            cw(i) = DataGridView5.Columns(i).Width()
+        For i = 0 To spaltenbreite.Length - 1
+            spaltenbreite(i) = DataGridView5.Columns(i).Width()
         Next
         While Liste = 3 AndAlso RowToPrint < DataGridView5.Rows.Count - 1
 
             If RowToPrint = 0 Then
-                For IDr = 0 To DataGridView5.Columns.Count - 1
-                    If DataGridView5.Columns(IDr).Visible = True Then
-                        Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView5.ColumnHeadersHeight)
+                For spalte = 0 To DataGridView5.Columns.Count - 1
+                    If DataGridView5.Columns(spalte).Visible = True Then
+                        Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView5.ColumnHeadersHeight)
                         e.Graphics.DrawRectangle(Pens.Black, cr)
-                        e.Graphics.DrawString(DataGridView5.Columns(IDr).HeaderText, headerfont, Brushes.Black, cr, sf)
-                        leftmargin = leftmargin + cw(IDr)
+                        e.Graphics.DrawString(DataGridView5.Columns(spalte).HeaderText, headerfont, Brushes.Black, cr, sf)
+                        leftmargin = leftmargin + spaltenbreite(spalte)
                     End If
                 Next
                 leftmargin = 25
                 topmargin = topmargin + DataGridView5.ColumnHeadersHeight()
             End If
 
-            For IDr = 0 To DataGridView5.Columns.Count - 1
-                If DataGridView5.Columns(IDr).Visible = True Then
-                    Dim cr As New Rectangle(leftmargin, topmargin, cw(IDr), DataGridView5.Rows(RowToPrint).Height)
+            For spalte = 0 To DataGridView5.Columns.Count - 1
+                If DataGridView5.Columns(spalte).Visible = True Then
+                    Dim cr As New Rectangle(leftmargin, topmargin, spaltenbreite(spalte), DataGridView5.Rows(RowToPrint).Height)
                     e.Graphics.DrawRectangle(Pens.Black, cr)
-                    e.Graphics.DrawString(DataGridView5.Rows(RowToPrint).Cells(IDr).Value.ToString(), cellFont, Brushes.Black, cr, sf)
-                    leftmargin = leftmargin + cw(IDr)
+                    e.Graphics.DrawString(DataGridView5.Rows(RowToPrint).Cells(spalte).Value.ToString(), cellFont, Brushes.Black, cr, sf)
+                    leftmargin = leftmargin + spaltenbreite(spalte)
                 End If
             Next
             leftmargin = 25

@@ -27,28 +27,28 @@ Partial Public Class Aufgaben4
 
         ' Only the time of day is kept, so it can be compared with the time-only value in column
         ' 2.
-        Dim jzt As Object = TimeValue(Now)
+        Dim jetzt As Object = TimeValue(Now)
         ' Today's date at midnight, so the day difference below is 0 only for entries dated today.
-        Dim hts As Date = Strings.Left(DateValue(Now), 10)
+        Dim heute As Date = Strings.Left(DateValue(Now), 10)
         Dim delta As Object
         Dim zeit As Object
-        Dim tips As Object
+        Dim aufgabe As Object
         Dim i As Object
-        Dim j As Object
-        Dim k As Object
+        Dim datum As Object
+        Dim uhrzeit As Object
         For i = 0 To DataGridView1.RowCount - 1
-            j = DataGridView1.Item(1, i).Value
-            k = DataGridView1.Item(2, i).Value
-            tips = DataGridView1.Item(0, i).Value
+            datum = DataGridView1.Item(1, i).Value
+            uhrzeit = DataGridView1.Item(2, i).Value
+            aufgabe = DataGridView1.Item(0, i).Value
 
-            delta = DateDiff(DateInterval.Day, hts, j)
+            delta = DateDiff(DateInterval.Day, heute, datum)
             ' The result is the current time minus the due time, in whole minutes. For example, if
             ' the entry is due at 10:15 and it is now 10:01, the result is -14, which triggers the
             ' 15-minute reminder. A result of -29 triggers the 30-minute one. A cell that holds no
             ' time leaves zeit empty instead of at the value of the row before.
             zeit = Nothing
-            zeit = DateDiff(DateInterval.Minute, k, jzt)
-            If IsDate(j) = True Then
+            zeit = DateDiff(DateInterval.Minute, uhrzeit, jetzt)
+            If IsDate(datum) = True Then
                 ' Only entries dated today raise a reminder. Earlier and later dates give a
                 ' nonzero day count.
                 Select Case delta
@@ -58,25 +58,25 @@ Partial Public Class Aufgaben4
                             Select Case langu
                                 Case "englisch"
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     ' With setting 3, the message does not depend on the time. It
                                     ' appears on every call for every row dated today.
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " is due today", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is due today", MsgBoxStyle.Information, "Reminder")
                                     End If
                                 Case Else
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                             End Select
                         End If
@@ -86,37 +86,37 @@ Partial Public Class Aufgaben4
         ' Same checks as for DataGridView1. Keep the three loops in step when changing texts or
         ' settings.
         For i = 0 To DataGridView3.RowCount - 1
-            j = DataGridView3.Item(1, i).Value
-            k = DataGridView3.Item(2, i).Value
-            tips = DataGridView3.Item(0, i).Value
+            datum = DataGridView3.Item(1, i).Value
+            uhrzeit = DataGridView3.Item(2, i).Value
+            aufgabe = DataGridView3.Item(0, i).Value
 
-            delta = DateDiff(DateInterval.Day, hts, j)
+            delta = DateDiff(DateInterval.Day, heute, datum)
             zeit = Nothing
-            zeit = DateDiff(DateInterval.Minute, k, jzt)
-            If IsDate(j) = True Then
+            zeit = DateDiff(DateInterval.Minute, uhrzeit, jetzt)
+            If IsDate(datum) = True Then
                 Select Case delta
                     Case 0
                         If (delta = "") = False Then
                             Select Case langu
                                 Case "englisch"
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " is due today", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is due today", MsgBoxStyle.Information, "Reminder")
                                     End If
                                 Case Else
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                             End Select
                         End If
@@ -125,37 +125,37 @@ Partial Public Class Aufgaben4
         Next
         ' Same checks as for DataGridView1.
         For i = 0 To DataGridView4.RowCount - 1
-            j = DataGridView4.Item(1, i).Value
-            k = DataGridView4.Item(2, i).Value
-            tips = DataGridView4.Item(0, i).Value
+            datum = DataGridView4.Item(1, i).Value
+            uhrzeit = DataGridView4.Item(2, i).Value
+            aufgabe = DataGridView4.Item(0, i).Value
 
-            delta = DateDiff(DateInterval.Day, hts, j)
+            delta = DateDiff(DateInterval.Day, heute, datum)
             zeit = Nothing
-            zeit = DateDiff(DateInterval.Minute, k, jzt)
-            If IsDate(j) = True Then
+            zeit = DateDiff(DateInterval.Minute, uhrzeit, jetzt)
+            If IsDate(datum) = True Then
                 Select Case delta
                     Case 0
                         If (delta = "") = False Then
                             Select Case langu
                                 Case "englisch"
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 15 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is in 30 Min. due", MsgBoxStyle.Information, "Reminder")
                                     End If
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " is due today", MsgBoxStyle.Information, "Reminder")
+                                        MsgBox(aufgabe & " is due today", MsgBoxStyle.Information, "Reminder")
                                     End If
                                 Case Else
                                     If (zeit = -14) And (RibbonComboBox5.SelectedValue = 1) Then
-                                        MsgBox(tips & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 15 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (zeit = -29) And (RibbonComboBox5.SelectedValue = 2) Then
-                                        MsgBox(tips & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist in 30 Min. fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                                     If (RibbonComboBox5.SelectedValue = 3) Then
-                                        MsgBox(tips & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
+                                        MsgBox(aufgabe & " ist heute fällig", MsgBoxStyle.Information, "Erinnerung")
                                     End If
                             End Select
                         End If

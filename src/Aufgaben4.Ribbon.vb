@@ -291,15 +291,15 @@ Partial Public Class Aufgaben4
             Case 0
 
                 ' All five cell values are read before RemoveAt, because the row and its index are
-                ' gone afterwards. The target grid takes them in the same order: id, name, error,
-                ' status, last change.
+                ' gone afterwards. The target grid takes them in the same order: task, date, time,
+                ' status, detail.
                 Dim index As Integer = DataGridView1.CurrentRow.Index
-                Dim id As Object = DataGridView1.Item(0, index).Value
-                Dim taskname As Object = DataGridView1.Item(1, index).Value
-                Dim error1 As Object = DataGridView1.Item(2, index).Value
-                Dim stattus As Object = DataGridView1.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView1.Item(4, index).Value
-                DataGridView3.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView1.Item(0, index).Value
+                Dim datum As Object = DataGridView1.Item(1, index).Value
+                Dim zeit As Object = DataGridView1.Item(2, index).Value
+                Dim status As Object = DataGridView1.Item(3, index).Value
+                Dim detailtext As Object = DataGridView1.Item(4, index).Value
+                DataGridView3.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView1.Rows.RemoveAt(index)
                 ' RowCount - 2 is the task just added: the count includes one trailing row after
                 ' the data, so with 2 tasks before the add RowCount becomes 4 and the new task is
@@ -316,12 +316,12 @@ Partial Public Class Aufgaben4
             Case 1
 
                 Dim index As Integer = DataGridView3.CurrentRow.Index
-                Dim id As Object = DataGridView3.Item(0, index).Value
-                Dim taskname As Object = DataGridView3.Item(1, index).Value
-                Dim error1 As Object = DataGridView3.Item(2, index).Value
-                Dim stattus As Object = DataGridView3.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView3.Item(4, index).Value
-                DataGridView4.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView3.Item(0, index).Value
+                Dim datum As Object = DataGridView3.Item(1, index).Value
+                Dim zeit As Object = DataGridView3.Item(2, index).Value
+                Dim status As Object = DataGridView3.Item(3, index).Value
+                Dim detailtext As Object = DataGridView3.Item(4, index).Value
+                DataGridView4.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView3.Rows.RemoveAt(index)
                 DataGridView4.CurrentCell = DataGridView4.Item(0, index + 1)
 
@@ -332,12 +332,12 @@ Partial Public Class Aufgaben4
             Case 2
 
                 Dim index As Integer = DataGridView4.CurrentRow.Index
-                Dim id As Object = DataGridView4.Item(0, index).Value
-                Dim taskname As Object = DataGridView4.Item(1, index).Value
-                Dim error1 As Object = DataGridView4.Item(2, index).Value
-                Dim stattus As Object = DataGridView4.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView4.Item(4, index).Value
-                DataGridView5.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView4.Item(0, index).Value
+                Dim datum As Object = DataGridView4.Item(1, index).Value
+                Dim zeit As Object = DataGridView4.Item(2, index).Value
+                Dim status As Object = DataGridView4.Item(3, index).Value
+                Dim detailtext As Object = DataGridView4.Item(4, index).Value
+                DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView4.Rows.RemoveAt(index)
                 DataGridView5.CurrentCell = DataGridView5.Item(0, index + 1)
                 DataGridView5.CurrentCell = DataGridView5.Item(0, DataGridView5.RowCount - 2)
@@ -370,12 +370,12 @@ Partial Public Class Aufgaben4
 
 
                 Dim index As Integer = DataGridView5.CurrentRow.Index
-                Dim id As Object = DataGridView5.Item(0, index).Value
-                Dim taskname As Object = DataGridView5.Item(1, index).Value
-                Dim error1 As Object = DataGridView5.Item(2, index).Value
-                Dim stattus As Object = DataGridView5.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView5.Item(4, index).Value
-                DataGridView4.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView5.Item(0, index).Value
+                Dim datum As Object = DataGridView5.Item(1, index).Value
+                Dim zeit As Object = DataGridView5.Item(2, index).Value
+                Dim status As Object = DataGridView5.Item(3, index).Value
+                Dim detailtext As Object = DataGridView5.Item(4, index).Value
+                DataGridView4.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView5.Rows.RemoveAt(index)
                 DataGridView4.CurrentCell = DataGridView4.Item(0, DataGridView4.RowCount - 2)
 
@@ -384,12 +384,12 @@ Partial Public Class Aufgaben4
             Case 2
 
                 Dim index As Integer = DataGridView4.CurrentRow.Index
-                Dim id As Object = DataGridView4.Item(0, index).Value
-                Dim taskname As Object = DataGridView4.Item(1, index).Value
-                Dim error1 As Object = DataGridView4.Item(2, index).Value
-                Dim stattus As Object = DataGridView4.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView4.Item(4, index).Value
-                DataGridView3.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView4.Item(0, index).Value
+                Dim datum As Object = DataGridView4.Item(1, index).Value
+                Dim zeit As Object = DataGridView4.Item(2, index).Value
+                Dim status As Object = DataGridView4.Item(3, index).Value
+                Dim detailtext As Object = DataGridView4.Item(4, index).Value
+                DataGridView3.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView4.Rows.RemoveAt(index)
                 DataGridView3.CurrentCell = DataGridView3.Item(0, DataGridView3.RowCount - 2)
 
@@ -399,12 +399,12 @@ Partial Public Class Aufgaben4
             Case 1
 
                 Dim index As Integer = DataGridView3.CurrentRow.Index
-                Dim id As Object = DataGridView3.Item(0, index).Value
-                Dim taskname As Object = DataGridView3.Item(1, index).Value
-                Dim error1 As Object = DataGridView3.Item(2, index).Value
-                Dim stattus As Object = DataGridView3.Item(3, index).Value
-                Dim letztemodif As Object = DataGridView3.Item(4, index).Value
-                DataGridView1.Rows.Add(id, taskname, error1, stattus, letztemodif)
+                Dim aufgabe As Object = DataGridView3.Item(0, index).Value
+                Dim datum As Object = DataGridView3.Item(1, index).Value
+                Dim zeit As Object = DataGridView3.Item(2, index).Value
+                Dim status As Object = DataGridView3.Item(3, index).Value
+                Dim detailtext As Object = DataGridView3.Item(4, index).Value
+                DataGridView1.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                 DataGridView3.Rows.RemoveAt(index)
                 DataGridView1.CurrentCell = DataGridView1.Item(0, DataGridView1.RowCount - 2)
 

@@ -201,13 +201,10 @@ Partial Public Class Aufgaben4
         If File.Exists(ladendatei) Then
 
 
-            ' The file is read as Windows-1252 (code page 1252), whatever the variable name says.
+            ' The file is read as Windows-1252 (code page 1252).
             ' Umlauts in saved tasks depend on writing with the same code page.
-            Dim utf8WithoutBom As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
-            Dim sr As IO.StreamReader = New IO.StreamReader(ladendatei, utf8WithoutBom)
-
-            Dim smellezo3 As String
-            smellezo3 = ladendatei
+            Dim windows1252 As System.Text.Encoding = System.Text.Encoding.GetEncoding(1252)
+            Dim sr As IO.StreamReader = New IO.StreamReader(ladendatei, windows1252)
 
             Me.ToolStripStatusLabel1.Text = System.IO.Path.GetFullPath(ladendatei)
 
@@ -216,7 +213,7 @@ Partial Public Class Aufgaben4
             Dim priocText As String
             Dim erledigttext As String
 
-            Dim zeile1, zeile2, zeile3, zeile4 As String
+            Dim anzahl1, anzahl2, anzahl3, anzahl4 As String
 
             ' File layout, as GridboxSave writes it: four tab titles (prio a, prio b, prio c, Erledigt),
             ' four row counts in the same order, then the rows of each grid in that order.
@@ -240,10 +237,10 @@ Partial Public Class Aufgaben4
             ' These four lines are row counts. Each For loop below reads exactly that many lines,
             ' so a wrong count shifts every later row into the wrong grid. A count of 0 skips its
             ' loop.
-            zeile1 = sr.ReadLine
-            zeile2 = sr.ReadLine
-            zeile3 = sr.ReadLine
-            zeile4 = sr.ReadLine
+            anzahl1 = sr.ReadLine
+            anzahl2 = sr.ReadLine
+            anzahl3 = sr.ReadLine
+            anzahl4 = sr.ReadLine
             Dim zeilen As New FileIO.TextFieldParser(sr) With {.TrimWhiteSpace = False, .Delimiters = {";"}}
 
 
@@ -252,13 +249,13 @@ Partial Public Class Aufgaben4
             ' Each row line is split into its cells (see Felder) and each piece fills one cell, fitted
             ' to the grid's columns. For example, "A;B;;D" gives five cells, the third and the fifth
             ' empty.
-            For i = 1 To zeile1
+            For i = 1 To anzahl1
                 array = Felder(zeilen)
                 ReDim Preserve array(DataGridView1.Columns.Count - 1)
                 Me.DataGridView1.Rows.Add(array)
             Next i
 
-            For x = 1 To zeile2
+            For x = 1 To anzahl2
                 array = Felder(zeilen)
                 ReDim Preserve array(DataGridView3.Columns.Count - 1)
                 Me.DataGridView3.Rows.Add(array)
@@ -267,13 +264,13 @@ Partial Public Class Aufgaben4
             Dim I2 As Integer
             Dim I3 As Integer
 
-            For I2 = 1 To zeile3
+            For I2 = 1 To anzahl3
                 array = Felder(zeilen)
                 ReDim Preserve array(DataGridView4.Columns.Count - 1)
                 Me.DataGridView4.Rows.Add(array)
             Next I2
 
-            For I3 = 1 To zeile4
+            For I3 = 1 To anzahl4
                 array = Felder(zeilen)
                 ReDim Preserve array(DataGridView5.Columns.Count - 1)
                 Me.DataGridView5.Rows.Add(array)
@@ -308,33 +305,33 @@ Partial Public Class Aufgaben4
                 RibbonButton43.Image = My.Resources._1453764859_Music2
             End If
 
-            Dim schriftdatei As String = My.Settings.schrift
+            Dim schriftname As String = My.Settings.schrift
 
 
             ' Every grid uses the saved font name at size 12, regular. Only the done grid's text
             ' is greyed.
-            DataGridView1.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
-            DataGridView3.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
-            DataGridView4.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
-            DataGridView5.DefaultCellStyle.Font = New Font(schriftdatei, 12, FontStyle.Regular)
+            DataGridView1.DefaultCellStyle.Font = New Font(schriftname, 12, FontStyle.Regular)
+            DataGridView3.DefaultCellStyle.Font = New Font(schriftname, 12, FontStyle.Regular)
+            DataGridView4.DefaultCellStyle.Font = New Font(schriftname, 12, FontStyle.Regular)
+            DataGridView5.DefaultCellStyle.Font = New Font(schriftname, 12, FontStyle.Regular)
             DataGridView5.DefaultCellStyle.ForeColor = Color.DarkGray
 
             Dim temp As RibbonLabel = New RibbonLabel
-            temp.Text = schriftdatei
+            temp.Text = schriftname
             RibbonComboBox1.SelectedItem = temp
 
 
-            Dim datei1 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrunda)
-            Dim datei2 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundb)
-            Dim datei3 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundc)
-            Dim datei4 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundd)
+            Dim hintergrund1 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrunda)
+            Dim hintergrund2 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundb)
+            Dim hintergrund3 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundc)
+            Dim hintergrund4 As Color = System.Drawing.Color.FromArgb(My.Settings.hintergrundd)
 
             ' A stored colour of 0 means no custom header colour. The grid then keeps the system
             ' visual style. Any other value turns visual styles off so that BackColor takes
             ' effect.
             If My.Settings.hintergrunda <> 0 Then
                 Me.DataGridView1.EnableHeadersVisualStyles = False
-                Me.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = datei1
+                Me.DataGridView1.ColumnHeadersDefaultCellStyle.BackColor = hintergrund1
 
             Else
                 Me.DataGridView1.EnableHeadersVisualStyles = True
@@ -342,7 +339,7 @@ Partial Public Class Aufgaben4
 
             If My.Settings.hintergrundb <> 0 Then
                 Me.DataGridView3.EnableHeadersVisualStyles = False
-                Me.DataGridView3.ColumnHeadersDefaultCellStyle.BackColor = datei2
+                Me.DataGridView3.ColumnHeadersDefaultCellStyle.BackColor = hintergrund2
 
             Else
                 Me.DataGridView3.EnableHeadersVisualStyles = True
@@ -350,7 +347,7 @@ Partial Public Class Aufgaben4
 
             If My.Settings.hintergrundc <> 0 Then
                 Me.DataGridView4.EnableHeadersVisualStyles = False
-                Me.DataGridView4.ColumnHeadersDefaultCellStyle.BackColor = datei3
+                Me.DataGridView4.ColumnHeadersDefaultCellStyle.BackColor = hintergrund3
 
             Else
                 Me.DataGridView4.EnableHeadersVisualStyles = True
@@ -358,7 +355,7 @@ Partial Public Class Aufgaben4
 
             If My.Settings.hintergrundd <> 0 Then
                 Me.DataGridView5.EnableHeadersVisualStyles = False
-                Me.DataGridView5.ColumnHeadersDefaultCellStyle.BackColor = datei4
+                Me.DataGridView5.ColumnHeadersDefaultCellStyle.BackColor = hintergrund4
 
             Else
                 Me.DataGridView5.EnableHeadersVisualStyles = True

@@ -64,8 +64,6 @@ Partial Public Class Aufgaben4
 
         Me.Text = "Aufgaben 4"
 
-        
-        Dim sprachversion As Object = "deutsch"
 
         NeueAdresseToolStripMenuItem.Text = "Neue Aufgabe"
         ÄnderncontextMenuItem.Text = "Aufgabe ändern"
@@ -406,7 +404,7 @@ Partial Public Class Aufgaben4
     ''' events. No disposes the form and lets closing continue. Cancel, which is also returned when
     ''' the box is closed with its X, sets e.Cancel and keeps the window open.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Aufgaben4_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
 
         Select Case langu
@@ -485,11 +483,10 @@ Partial Public Class Aufgaben4
             ' ReadAllText below, in the system ANSI code page.
             sr = New StreamReader(datei)
             sr.Close()
-            Dim a = datei
             ToolStripStatusLabel1.Text = IO.Path.GetFullPath(datei)
             ' Lines are split on CR LF only, so a file with bare LF endings arrives as one string
             ' and becomes a single row.
-            Dim str() As String = Split(My.Computer.FileSystem.ReadAllText(a, System.Text.Encoding.Default), vbCrLf)
+            Dim str() As String = Split(My.Computer.FileSystem.ReadAllText(datei, System.Text.Encoding.Default), vbCrLf)
             Dim s As String
             Dim l() As String
             With DataGridView1

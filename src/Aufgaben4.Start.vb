@@ -20,7 +20,6 @@ Partial Public Class Aufgaben4
         ToolStripStatusLabel3.Text = Date.Today
         Timer2.Start()
 
-        Dim schrift As Font
         Dim schriftFamilie As String
         Dim schriftGroesse As Integer
 
@@ -79,7 +78,6 @@ Partial Public Class Aufgaben4
 
         schriftFamilie = "Arial"
         schriftGroesse = 12
-        schrift = New Font(schriftFamilie, schriftGroesse, FontStyle.Bold)
         DataGridView1.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
 
         DataGridView3.DefaultCellStyle.Font = New Font(schriftFamilie, schriftGroesse, FontStyle.Regular)
@@ -94,8 +92,8 @@ Partial Public Class Aufgaben4
         ' A missing key or value comes back as Nothing, which is not equal to "englisch", so the
         ' German branch runs. langu must be settled here because the status text below branches on
         ' it.
-        Dim Such2 As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Sprache", Nothing)
-        If Such2 = "englisch" Then
+        Dim sprache As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Mellezo\Aufgaben", "Sprache", Nothing)
+        If sprache = "englisch" Then
             EnglischToolStripMenuItem_Click(sender, e)
             Me.Text = "Taskmanager 4"
         Else

@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Imports System.Windows
-Imports WindowsContactControl
 
 Partial Public Class Aufgaben4
     Inherits System.Windows.Forms.RibbonForm

@@ -148,31 +148,31 @@ Public Class Detail
                         ' are gone after it.
                         Dim zeile = Aufgaben4.DataGridView1.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView1.Rows.RemoveAt(zeile)
                     Case 1
                         Aufgaben4.DataGridView3.CurrentRow.Cells.Item(3).Value = "Fertig"
                         Dim zeile = Aufgaben4.DataGridView3.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView3.Rows.RemoveAt(zeile)
                     Case 2
                         Aufgaben4.DataGridView4.CurrentRow.Cells.Item(3).Value = "Fertig"
                         Dim zeile = Aufgaben4.DataGridView4.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView4.Rows.RemoveAt(zeile)
                 End Select
             End If
@@ -184,31 +184,31 @@ Public Class Detail
                         Aufgaben4.DataGridView1.CurrentRow.Cells.Item(3).Value = "Finished"
                         Dim zeile = Aufgaben4.DataGridView1.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView1.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView1.Rows.RemoveAt(zeile)
                     Case 1
                         Aufgaben4.DataGridView3.CurrentRow.Cells.Item(3).Value = "Finished"
                         Dim zeile = Aufgaben4.DataGridView3.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView3.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView3.Rows.RemoveAt(zeile)
                     Case 2
                         Aufgaben4.DataGridView4.CurrentRow.Cells.Item(3).Value = "Finished"
                         Dim zeile = Aufgaben4.DataGridView4.CurrentRow.Index
                         Dim aufgabe = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(0).Value
-                        Dim beschreibung = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(1).Value
+                        Dim datum = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(1).Value
                         Dim zeit = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(2).Value
                         Dim status = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(3).Value
-                        Dim index = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(4).Value
-                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, beschreibung, zeit, status, index)
+                        Dim detailtext = Aufgaben4.DataGridView4.CurrentRow.Cells.Item(4).Value
+                        Aufgaben4.DataGridView5.Rows.Add(aufgabe, datum, zeit, status, detailtext)
                         Aufgaben4.DataGridView4.Rows.RemoveAt(zeile)
 
                 End Select
@@ -250,13 +250,13 @@ Public Class Detail
 
         Me.PictureBox1.ImageLocation = Me.OpenFileDialog1.FileName
         TextBox9.Text = PictureBox1.ImageLocation
-        Dim picFile As String = (OpenFileDialog1.FileName)
+        Dim picFile As String = OpenFileDialog1.FileName
         TextBox9.Text = picFile
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
 
-        Dim picFile As String = (OpenFileDialog1.FileName)
+        Dim picFile As String = OpenFileDialog1.FileName
 
         ' FileOk fires only when a file is confirmed, so the setting is written only then and
         ' saved right away.
@@ -346,8 +346,6 @@ Public Class Detail
     End Sub
 
     Private Sub ComboBox1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.MouseHover
-
-        Dim clientPoint As Point = ComboBox1.PointToClient(Control.MousePosition)
 
         On Error Resume Next
 
@@ -467,17 +465,16 @@ Public Class Detail
 
 
         Dim Zeit As DateTime = TimeValue(Now)
-        Dim Std As String = Microsoft.VisualBasic.Left(TimeValue(Now), 5)
         Dim akt = Me.ComboBox1.Text
 
 
         On Error Resume Next
-        Dim xxx
+        Dim differenz
         ' The difference is now minus the chosen time, which stays negative while that time lies
         ' ahead. A chosen time of 10:15 at 10:01 gives -14. The warning shows only at exactly -14
         ' or -29, and only when the minute spinner changes.
-        xxx = DateDiff(DateInterval.Minute, CDate(akt), Zeit)
-        Select Case xxx
+        differenz = DateDiff(DateInterval.Minute, CDate(akt), Zeit)
+        Select Case differenz
             Case "-14"
                 Label4.Visible = True
                 Label4.Text = "Aufgabe ist in 15 Minuten fällig"
